@@ -161,6 +161,11 @@ Partial Public Class mFrmH0561MT
         'コマンドラインで取得した内容を渡す
         mstrCommand = Microsoft.VisualBasic.Command()
 
+        '画面定義ファイルの名称、文字コード、シリアライザー
+        mstr画面定義_File = "\" & gstrPGMID & ".xml"
+        Shift_JIS = Encoding.GetEncoding("Shift_JIS")
+        serializer = New System.Xml.Serialization.XmlSerializer(GetType(XmlData))
+
         'XMLファイルの読込み
         Call subXml_画面定義_Read()
 

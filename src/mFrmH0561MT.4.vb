@@ -152,8 +152,7 @@ Partial Public Class mFrmH0561MT
         '各項目定義XMLファイルが存在するかを判定
         If System.IO.File.Exists(mstrXml画面定義_File) = True Then
 
-            ' Shift_JIS and serializer must be assigned before this is called. Neither is set in
-            ' this class's shown code.
+            ' Shift_JIS and serializer must be assigned before this is called.
             objXmlStream = New System.IO.StreamReader(mstrXml画面定義_File, Shift_JIS)
 
             'XMLファイルの読込
