@@ -357,7 +357,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel Or Me.txt品番T.NnsErrValue Then
         Else
             If Me.txt品番T.Text = vbNullString Then
-                Me.txt品番T.Text = gudt項目Data(12).mlngInitTo
+                Me.txt品番T.Text = gudt項目Data(12).mstrInitTo
                 Me.txt品番T.Focus()
                 gblnERR_On = True
             End If
