@@ -172,6 +172,7 @@ Partial Public Class mFrmH0561MT
         ' Clicking the label runs subタグ処理 only when mintToTxtFlag is not 1.
         If gudt項目Data(3).mintToTxtFlag = 1 Then
         Else
+            Me.ActiveControl = txt仕入F
             Call subタグ処理()
         End If
     End Sub
@@ -413,6 +414,7 @@ Partial Public Class mFrmH0561MT
     Private Sub lbl品番_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl品番.MouseClick
         If gudt項目Data(12).mintToTxtFlag = 1 Then
         Else
+            Me.ActiveControl = txt品番F
             Call subタグ処理()
         End If
     End Sub
@@ -765,6 +767,7 @@ Partial Public Class mFrmH0561MT
     Private Sub lbl店舗_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl店舗.MouseClick
         If gudt項目Data(1).mintToTxtFlag = 1 Then
         Else
+            Me.ActiveControl = txt店舗F
             Call subタグ処理()
         End If
     End Sub

@@ -85,7 +85,7 @@ Partial Public Class mFrmH0561MT
 
     Private Sub lbl担当者_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl担当者.MouseClick
         ' A label click opens item handling only when the To-text flag is not 1.
-        If gudt項目Data(8).mintToTxtFlag <> 1 Then subタグ処理()
+        If gudt項目Data(8).mintToTxtFlag <> 1 Then Me.ActiveControl = txt担当者F : subタグ処理()
     End Sub
 
     Private Sub cbo担当者F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者F.DropDown
@@ -315,7 +315,7 @@ Chk_Cancel:
     End Sub
 
     Private Sub lbl部門_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl部門.MouseClick
-        If gudt項目Data(2).mintToTxtFlag <> 1 Then subタグ処理()
+        If gudt項目Data(2).mintToTxtFlag <> 1 Then Me.ActiveControl = txt部門F : subタグ処理()
     End Sub
 
     Private Sub cbo部門F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.DropDown

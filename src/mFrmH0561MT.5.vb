@@ -237,6 +237,7 @@ Partial Public Class mFrmH0561MT
     Private Sub lbl免税区分_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl免税区分.MouseClick
         ' A label click runs subタグ処理 only when mintToTxtFlag is not 1.
         If gudt項目Data(20).mintToTxtFlag <> 1 Then
+            Me.ActiveControl = txt免税区分F
             Call subタグ処理()
         End If
     End Sub
@@ -427,6 +428,7 @@ Partial Public Class mFrmH0561MT
     '****
     Private Sub lbl季節_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl季節.MouseClick
         If gudt項目Data(17).mintToTxtFlag <> 1 Then
+            Me.ActiveControl = txt季節F
             Call subタグ処理()
         End If
     End Sub
@@ -574,6 +576,7 @@ Partial Public Class mFrmH0561MT
     '****
     Private Sub lbl最終売上_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl最終売上.MouseClick
         If gudt項目Data(11).mintToTxtFlag <> 1 Then
+            Me.ActiveControl = txt最終売上F
             Call subタグ処理()
         End If
     End Sub

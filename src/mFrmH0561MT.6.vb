@@ -19,6 +19,7 @@ Partial Public Class mFrmH0561MT
 
     Private Sub lbl登録日付_MouseClick(sender As Object, e As MouseEventArgs) Handles lbl登録日付.MouseClick
         If gudt項目Data(10).mintToTxtFlag <> 1 Then
+            Me.ActiveControl = txt登録日付F
             Call subタグ処理()
         End If
     End Sub

@@ -176,6 +176,7 @@ Partial Public Class mFrmH0561MT
             Exit Sub
         End If
 
+        Me.ActiveControl = txtカラーF
         subタグ処理()
     End Sub
     '***********************************************************************************
@@ -432,6 +433,7 @@ Partial Public Class mFrmH0561MT
             Exit Sub
         End If
 
+        Me.ActiveControl = txtクラスF
         subタグ処理()
     End Sub
     '***********************************************************************************
@@ -676,6 +678,7 @@ Partial Public Class mFrmH0561MT
             Exit Sub
         End If
 
+        Me.ActiveControl = txtサイズF
         subタグ処理()
     End Sub
     '***********************************************************************************
@@ -912,6 +915,7 @@ Partial Public Class mFrmH0561MT
             Exit Sub
         End If
 
+        Me.ActiveControl = txtメーカF
         subタグ処理()
     End Sub
 

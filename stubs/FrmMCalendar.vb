@@ -1,5 +1,6 @@
-' Stand-in for the maker's calendar dialog (FrmMCalendar): a month calendar; picking a day sets
-' mblnOutFlag and mdtmOutDate and closes, Escape closes with mblnOutFlag False.
+' Stand-in for the maker's calendar dialog (FrmMCalendar): a month calendar; picking a day (a click,
+' or Enter on the day the arrow keys select, shown under the calendar) sets mblnOutFlag and
+' mdtmOutDate and closes, Escape closes with mblnOutFlag False.
 Namespace FrmMCalendar
 
     Public Class mFrmMCalendar
@@ -9,25 +10,37 @@ Namespace FrmMCalendar
         Public mblnOutFlag As Boolean
         Public mdtmOutDate As Date
 
+        Private ReadOnly mlblDay As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleCenter}
+
         Public Sub New()
             FormBorderStyle = FormBorderStyle.FixedToolWindow
             StartPosition = FormStartPosition.Manual
             KeyPreview = True
-            AutoSize = True
-            AutoSizeMode = AutoSizeMode.GrowAndShrink
             Controls.Add(mclMCalender1)
-            AddHandler mclMCalender1.DateSelected, AddressOf mclMCalender1_DateSelected
+            Controls.Add(mlblDay)
+            ClientSize = New Size(mclMCalender1.Width, mclMCalender1.Height + mlblDay.Height)
+            AddHandler mclMCalender1.DateSelected, Sub(sender As Object, e As DateRangeEventArgs) subPick(e.Start)
+            AddHandler mclMCalender1.DateChanged, Sub(sender As Object, e As DateRangeEventArgs) mlblDay.Text = e.Start.ToString("yyyy/MM/dd")
         End Sub
 
-        Private Sub mclMCalender1_DateSelected(ByVal sender As Object, ByVal e As DateRangeEventArgs)
-            mdtmOutDate = e.Start
+        Private Sub subPick(ByVal dtmDay As Date)
+            mdtmOutDate = dtmDay
             mblnOutFlag = True
             Close()
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
-            If e.KeyCode = Keys.Escape Then Close()
+            If e.KeyCode = Keys.Escape Then
+                Close()
+            ElseIf e.KeyCode = Keys.Enter Then
+                subPick(mclMCalender1.SelectionStart)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnShown(ByVal e As EventArgs)
+            MyBase.OnShown(e)
+            mlblDay.Text = mclMCalender1.SelectionStart.ToString("yyyy/MM/dd")
         End Sub
     End Class
 

@@ -75,8 +75,8 @@ Public NotInheritable Class App
         Return strText
     End Function
 
-    ''' <summary>Runs the main form on its own UI thread and waits until its Shown handler ends.</summary>
-    Public Shared Sub Start()
+    ''' <summary>Runs the main form on its own UI thread and waits until its Shown handler ends (unless told not to).</summary>
+    Public Shared Sub Start(Optional ByVal blnWait As Boolean = True)
         mthrUi = New Thread(
             Sub()
                 Form = New mFrmH0561MT
@@ -86,8 +86,16 @@ Public NotInheritable Class App
         mthrUi.SetApartmentState(ApartmentState.STA)
         mthrUi.IsBackground = True
         mthrUi.Start()
-        WaitShown()
+        Dim dtmEnd As Date = Now.AddSeconds(60)
+        Do Until Form IsNot Nothing AndAlso Form.IsHandleCreated
+            If Now > dtmEnd Then Throw New TimeoutException("the main form was not created")
+            Thread.Sleep(50)
+        Loop
+
+        If blnWait Then WaitShown()
+
     End Sub
+
 
     ''' <summary>Closes the main form as F1 does and waits for its UI thread to end.</summary>
     Public Shared Sub [Stop]()
@@ -109,8 +117,14 @@ Public NotInheritable Class App
     End Sub
 
     ''' <summary>Starts an action that opens a modal dialog, without waiting for it.</summary>
-    Public Shared Sub UiLater(ByVal a As Action)
-        Form.BeginInvoke(a)
+    Public Shared Function UiLater(ByVal a As Action) As IAsyncResult
+        Return Form.BeginInvoke(a)
+    End Function
+
+    ''' <summary>Waits until an action started by UiLater has ended.</summary>
+    Public Shared Sub Await(ByVal ar As IAsyncResult)
+        If Not ar.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(30)) Then Throw New TimeoutException("the action did not end")
+        Form.EndInvoke(ar)
     End Sub
 
     Public Shared Function Ctl(Of T As Control)(ByVal strName As String, Optional ByVal frmOwner As Form = Nothing) As T
@@ -133,14 +147,6 @@ Public NotInheritable Class App
         Return Nothing
     End Function
 
-    ''' <summary>Waits until no form of the given type is open.</summary>
-    Public Shared Sub WaitClosed(ByVal typForm As Type)
-        Dim dtmEnd As Date = Now.AddSeconds(20)
-        Do While Now < dtmEnd AndAlso Ui(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) typForm.IsInstanceOfType(f) AndAlso f.Visible))
-            Thread.Sleep(100)
-        Loop
-    End Sub
-
     ''' <summary>A key as Windows Forms hands it on: first to the form (KeyPreview), then to the control.</summary>
     Public Shared Sub Key(ByVal ctlTarget As Control, ByVal keyData As Keys, Optional ByVal blnUp As Boolean = False)
         Dim strMethod As String = If(blnUp, "OnKeyUp", "OnKeyDown")
@@ -161,7 +167,57 @@ Public NotInheritable Class App
            End Sub)
     End Sub
 
+    ''' <summary>Picks the row of strCode in the open lookup dialog, or Escape when it is not listed; returns the codes listed.</summary>
+    Public Shared Function AnswerLookup(ByVal strCode As String) As String()
+        Dim frm As Form = WaitDialog(GetType(frmMASTER_GET.mfrmMASTER_GET))
+        Assert.NotNull(frm)
+        Return Ui(Function()
+                      Dim lvw As ListView = frm.Controls.OfType(Of ListView).Single()
+                      Dim astrCodes() As String = lvw.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+                      Dim itm As ListViewItem = lvw.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.Text = strCode)
+                      If itm Is Nothing Then
+                          Key(lvw, Keys.Escape)
+                      Else
+                          itm.Selected = True
+                          lvw.Focus()
+                          Key(lvw, Keys.Enter)
+                      End If
+                      Return astrCodes
+                  End Function)
+    End Function
+
+    ''' <summary>Types the password into the open password dialog and presses Enter.</summary>
+    Public Shared Sub AnswerPassword(ByVal strPassword As String)
+        Dim frm As Form = WaitDialog(GetType(cls共通.mFrmPassWord))
+        Assert.NotNull(frm)
+        Ui(Sub()
+               Dim txt As TextBox = frm.Controls.OfType(Of TextBox).Single()
+               txt.Text = strPassword
+               Key(txt, Keys.Enter)
+           End Sub)
+    End Sub
+
+    ''' <summary>The text of the open message box, which is then closed.</summary>
+    Public Shared Function AnswerMessageBox() As String
+        Dim frm As Form = WaitDialog(GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm"))
+        Assert.NotNull(frm)
+        Dim strText As String = CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm))
+        Ui(Sub() frm.Close())
+        Return strText
+    End Function
+
+    ''' <summary>Shift+F1 as the user presses it (starts the staff lookup, without waiting).</summary>
+    Public Shared Function ShiftF1() As IAsyncResult
+        Return UiLater(Sub()
+                    Key(Form, Keys.ShiftKey)
+                    Key(Form, Keys.F1)
+                    Key(Form, Keys.ShiftKey, True)
+                End Sub)
+    End Function
+
+
     ''' <summary>Presses a function key on the main form's key bar.</summary>
+
     Public Shared Sub FKey(ByVal intKey As Integer)
         Ui(Sub() Form.CntFP.cntFkey_Down_Chk(intKey))
     End Sub

@@ -61,12 +61,12 @@ Public Class ExtractionTests
 
     ''' <summary>F12, then the rows the list screen shows; Escape closes it.</summary>
     Private Shared Function ShowList() As String()
-        App.UiLater(Sub() App.FKey(12))
+        Dim ar As IAsyncResult = App.UiLater(Sub() App.FKey(12))
         Dim frm As Form = App.WaitDialog(GetType(Frm商品抽出一覧.mFrm商品抽出一覧))
         Assert.NotNull(frm)
         Dim astrRows() As String = App.Ui(Function() frm.Controls.OfType(Of ListView).Single().Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray())
         App.Ui(Sub() App.Key(frm, Keys.Escape))
-        App.WaitClosed(GetType(Frm商品抽出一覧.mFrm商品抽出一覧))
+        App.Await(ar)
         Return astrRows
     End Function
 
