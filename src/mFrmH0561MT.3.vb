@@ -168,6 +168,8 @@ Partial Public Class mFrmH0561MT
 
         'XMLファイルの読込み
         Call subXml_画面定義_Read()
+        '画面定義ファイル異常で閉じた場合は終了
+        If IsDisposed Then Exit Sub
 
         'コンボボックスデータ設定
         subCboデータ設定()
@@ -182,6 +184,9 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub FrmH0561MT_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
+        'Load中に閉じた場合は何もしない
+        If IsDisposed Then Exit Sub
 
 #Region "共通項目2"
 

@@ -35,7 +35,7 @@ Namespace cntFkeyPanel
         Public Sub New()
             Controls.Add(mlblMsg)
             For intKey As Integer = 1 To 12
-                mbtnKey(intKey) = New Button With {.Tag = intKey, .Top = 34, .Height = 56, .Width = 80, .Left = (intKey - 1) * 83 + (intKey - 1) \ 4 * 8, .Visible = False}
+                mbtnKey(intKey) = New Button With {.Tag = intKey, .TabStop = False, .Top = 34, .Height = 56, .Visible = False}
                 AddHandler mbtnKey(intKey).Click, Sub(sender As Object, e As EventArgs) cntFkey_Down_Chk(CInt(CType(sender, Button).Tag))
                 Controls.Add(mbtnKey(intKey))
             Next
@@ -57,9 +57,11 @@ Namespace cntFkeyPanel
             Select Case intMode
                 Case 1, 2
                     mintRow = (intMode - 1) * 12
+                    Dim intWidth As Integer = (ClientSize.Width - 16) \ 12
                     For intKey As Integer = 1 To 12
                         Dim intSlot As Integer = intKey + mintRow
                         With mbtnKey(intKey)
+                            .SetBounds((intKey - 1) * intWidth + (intKey - 1) \ 4 * 8, .Top, intWidth - 3, .Height)
                             .Text = mcntFPstrL_NAME(intSlot) & vbCrLf & mcntFPstrB_NAME(intSlot)
                             .BackColor = mcntFPcolBColor(intSlot)
                             .ForeColor = mcntFPcolFColor(intSlot)

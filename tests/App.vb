@@ -104,7 +104,13 @@ Public NotInheritable Class App
         mthrUi.Join(TimeSpan.FromSeconds(20))
     End Sub
 
+    ''' <summary>True once the UI thread has ended, that is, the main form has closed.</summary>
+    Public Shared Function WaitEnded() As Boolean
+        Return mthrUi.Join(TimeSpan.FromSeconds(20))
+    End Function
+
     Public Shared Sub WaitShown()
+
         If Not mevtShown.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("the main form was not shown")
     End Sub
 
@@ -216,7 +222,14 @@ Public NotInheritable Class App
     End Function
 
 
+    ''' <summary>Brings the main form to the front, as a click on it does, and resets it with F3.</summary>
+    Public Shared Sub Reset()
+        Ui(Sub() Form.Activate())
+        FKey(3)
+    End Sub
+
     ''' <summary>Presses a function key on the main form's key bar.</summary>
+
 
     Public Shared Sub FKey(ByVal intKey As Integer)
         Ui(Sub() Form.CntFP.cntFkey_Down_Chk(intKey))

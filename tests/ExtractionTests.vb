@@ -6,7 +6,7 @@ Imports Mono.Data.Sqlite
 Public Class ExtractionTests
 
     Public Sub New()
-        App.FKey(3)
+        App.Reset()
     End Sub
 
     ''' <summary>The extracted list as "store:product", in its order.</summary>

@@ -5,7 +5,7 @@ Imports System.Reflection
 Public Class LookupTests
 
     Public Sub New()
-        App.FKey(3)
+        App.Reset()
     End Sub
 
     Private Shared Function Header() As String()

@@ -5,7 +5,7 @@ Imports System.Reflection
 Public Class RangeEntryTests
 
     Public Sub New()
-        App.FKey(3)
+        App.Reset()
     End Sub
 
     Private Shared Function Label(ByVal strBox As String) As String
