@@ -227,6 +227,8 @@ Partial Public Class mFrmH0561MT
         lbl免税区分F.Text = ""
         lbl免税区分T.Text = ""
 
+        lbl季節F.Text = ""
+        lbl季節T.Text = ""
 
         'Fﾌﾚｰﾑ初期化
         gFkey(1) = True  '終了

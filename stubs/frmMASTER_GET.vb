@@ -2,7 +2,7 @@
 ' master for the company; Enter or a double click returns the chosen row, Escape returns nothing.
 ' Masters: 3 store, 5 department, 8 supplier, 9 maker, 23 class, 14 staff (range on the staff
 ' code), 30 item number (range on the maker), 13 SNAME with MAIN = mintInMasterSub. The range of
-' condition 1 always applies; its flag shows it for editing.
+' condition 1 applies whenever the caller names the condition; its flag shows it for editing.
 Imports Oracle.DataAccess.Client
 
 Namespace frmMASTER_GET
@@ -87,7 +87,7 @@ Namespace frmMASTER_GET
                 Exit Sub
             Else
                 strSQL = "SELECT CD, NM FROM " & strTable & " WHERE KAISYA = :KAISYA"
-                If strRange IsNot Nothing Then strSQL &= " AND " & strRange & " BETWEEN :CFROM AND :CTO"
+                If strRange IsNot Nothing AndAlso Not String.IsNullOrEmpty(mstrInCond1_Name) Then strSQL &= " AND " & strRange & " BETWEEN :CFROM AND :CTO"
                 strSQL &= " ORDER BY " & If(strRange = "MAKER", "MAKER, CD", "CD")
             End If
             mlvwList.Items.Clear()

@@ -60,6 +60,10 @@ Public Class LookupTests
         App.Await(ar)
         Assert.Equal("2", App.Text("txt店舗T"))
         Assert.Equal("駅前店", App.Text("lbl店舗T"))
+        ar = Home("txt担当者F")
+        Assert.Equal({"1", "2", "3"}, App.AnswerLookup("3"))
+        App.Await(ar)
+        Assert.Equal("田中", App.Text("lbl担当者F"))
     End Sub
 
     <Fact>

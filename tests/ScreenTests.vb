@@ -17,10 +17,11 @@ Public Class ScreenTests
         App.Enter("txt部門F", "20")
         App.Enter("txt部門T", "20")
         App.Enter("txt登録日付F", "2026/01/01")
+        App.Enter("txt季節F", "1")
         App.FKey(11)
         App.FKey(3)
-        Assert.Equal({"0", "9999", "", "0000/00/00", "9999/99/99", "0"},
-                     {App.Text("txt部門F"), App.Text("txt部門T"), App.Text("lbl部門F"), App.Text("txt登録日付F"), App.Text("txt登録日付T"), App.Text("lbl抽出商品")})
+        Assert.Equal({"0", "9999", "", "0000/00/00", "9999/99/99", "0", ""},
+                     {App.Text("txt部門F"), App.Text("txt部門T"), App.Text("lbl部門F"), App.Text("txt登録日付F"), App.Text("txt登録日付T"), App.Text("lbl抽出商品"), App.Text("lbl季節F")})
         Assert.Equal(0, App.Ui(Function() gdtbSYOHN.Rows.Count))
         Assert.False(App.Ui(Function() App.Form.CntFP.mcntFPintF_FUNC(12)))
     End Sub
