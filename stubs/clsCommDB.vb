@@ -149,6 +149,14 @@ Namespace clsCommDB
         Protected Function fncSelect(ByVal strSQL As String, ByVal ParamArray objNameValue() As Object) As DataTable
             Return mclsCommDB.fncSelect(mcnnMate, strSQL, objNameValue)
         End Function
+
+        ''' <summary>Adds each row of a query selecting code and name to the caller's table (CD, NM).</summary>
+        Protected Function fncFill(ByVal dtbTable As DataTable, ByVal strSQL As String, ByVal ParamArray objNameValue() As Object) As Boolean
+            For Each drw As DataRow In fncSelect(strSQL, objNameValue).Rows
+                dtbTable.Rows.Add(drw(0), drw(1))
+            Next
+            Return True
+        End Function
     End Class
 
     ''' <summary>A master of codes and names (CD, NM) per company, such as TENPO.</summary>
@@ -163,10 +171,7 @@ Namespace clsCommDB
 
         ''' <summary>Adds the company's rows (CD, NM, ordered by CD) to the caller's table.</summary>
         Public Function fncSQL_DataTable_Index_Get(ByVal dtbTable As DataTable) As Boolean
-            For Each drw As DataRow In fncSelect("SELECT CD, NM FROM " & mstrTable & " WHERE KAISYA = :KAISYA ORDER BY CD", "KAISYA", mintKAISYA).Rows
-                dtbTable.Rows.Add(drw("CD"), drw("NM"))
-            Next
-            Return True
+            Return fncFill(dtbTable, "SELECT CD, NM FROM " & mstrTable & " WHERE KAISYA = :KAISYA ORDER BY CD", "KAISYA", mintKAISYA)
         End Function
     End Class
 

@@ -20,10 +20,7 @@ Namespace clsHINBAN
         ''' <summary>Empties the caller's table, then adds the maker's item numbers (CD, NM).</summary>
         Public Function fncSQL_DataTable_Index_Get_1(ByVal dtbTable As DataTable, ByVal intMaker As Integer) As Boolean
             dtbTable.Clear()
-            For Each drw As DataRow In fncSelect("SELECT CD, NM FROM HINBAN WHERE KAISYA = :KAISYA AND MAKER = :MAKER ORDER BY CD", "KAISYA", mintKAISYA, "MAKER", intMaker).Rows
-                dtbTable.Rows.Add(drw("CD"), drw("NM"))
-            Next
-            Return True
+            Return fncFill(dtbTable, "SELECT CD, NM FROM HINBAN WHERE KAISYA = :KAISYA AND MAKER = :MAKER ORDER BY CD", "KAISYA", mintKAISYA, "MAKER", intMaker)
         End Function
     End Class
 

@@ -19,10 +19,7 @@ Namespace clsSNAME
 
         ''' <summary>Adds the SUB codes above 0 of MAIN mintMain (CD, NM) to the caller's table.</summary>
         Public Function fncSNAME_DataTable_Get_NM(ByVal dtbTable As DataTable) As Boolean
-            For Each drw As DataRow In fncSelect("SELECT SUB, NM FROM SNAME WHERE KAISYA = :KAISYA AND MAIN = :MAIN AND SUB > 0 ORDER BY SUB", "KAISYA", mintKAISYA, "MAIN", mintMain).Rows
-                dtbTable.Rows.Add(drw("SUB"), drw("NM"))
-            Next
-            Return True
+            Return fncFill(dtbTable, "SELECT SUB, NM FROM SNAME WHERE KAISYA = :KAISYA AND MAIN = :MAIN AND SUB > 0 ORDER BY SUB", "KAISYA", mintKAISYA, "MAIN", mintMain)
         End Function
 
         ''' <summary>The name of MAIN mintMain, SUB mlngSub into mstrSname_Name.</summary>

@@ -75,6 +75,11 @@ Public NotInheritable Class App
         Return strText
     End Function
 
+    ''' <summary>Writes the program folder's layout file (the test layout unless told otherwise).</summary>
+    Public Shared Sub WriteLayout(Optional ByVal strText As String = Nothing)
+        File.WriteAllText(LayoutFile, If(strText, Layout()), ShiftJis)
+    End Sub
+
     ''' <summary>Runs the main form on its own UI thread and waits until its Shown handler ends (unless told not to).</summary>
     Public Shared Sub Start(Optional ByVal blnWait As Boolean = True)
         mthrUi = New Thread(
@@ -226,6 +231,12 @@ Public NotInheritable Class App
     Public Shared Sub Reset()
         Ui(Sub() Form.Activate())
         FKey(3)
+    End Sub
+
+    ''' <summary>Types an item's From and To codes, as Enter does for each box.</summary>
+    Public Shared Sub Range(ByVal strItem As String, ByVal strFrom As String, ByVal strTo As String)
+        Enter("txt" & strItem & "F", strFrom)
+        Enter("txt" & strItem & "T", strTo)
     End Sub
 
     ''' <summary>Presses a function key on the main form's key bar.</summary>

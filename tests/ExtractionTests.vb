@@ -20,8 +20,7 @@ Public Class ExtractionTests
 
     <Fact>
     Public Sub F11AddsEachMatchingStoreAndProductOnce()
-        App.Enter("txt部門F", "10")
-        App.Enter("txt部門T", "10")
+        App.Range("部門", "10", "10")
         App.FKey(11)
         Assert.Equal(New String() {"1:4901001", "2:4901001"}, Extracted())
         Assert.Equal("2", App.Text("lbl抽出商品"))
@@ -34,8 +33,7 @@ Public Class ExtractionTests
 
     <Fact>
     Public Sub F6TakesTheLastPullBack()
-        App.Enter("txt部門F", "10")
-        App.Enter("txt部門T", "10")
+        App.Range("部門", "10", "10")
         App.FKey(11)
         App.Enter("txt部門T", "20")
         App.FKey(11)
@@ -48,13 +46,11 @@ Public Class ExtractionTests
 
     <Fact>
     Public Sub F12ListsTheHandedProductsEachTime()
-        App.Enter("txt部門F", "20")
-        App.Enter("txt部門T", "20")
+        App.Range("部門", "20", "20")
         App.FKey(11)
         Assert.Equal({"1 本店 4902001 Tシャツ 赤 衣料 西物産 川本繊維", "2 駅前店 4902002 パーカー 青 衣料 西物産 川本繊維"}, ShowList())
         App.FKey(3)
-        App.Enter("txt商品F", "4903001")
-        App.Enter("txt商品T", "4903001")
+        App.Range("商品", "4903001", "4903001")
         App.FKey(11)
         Assert.Equal({"3 郊外店 4903001 マグカップ 雑貨 東商事 森田工業"}, ShowList())
     End Sub
@@ -75,10 +71,8 @@ Public Class ExtractionTests
         Dim strSQL As String = App.Ui(Function() App.Form.Fnc商品_MakeSQL())
         Assert.DoesNotContain("A.BUMON", strSQL)
         Assert.DoesNotContain("A.CLASS", strSQL)
-        App.Enter("txt部門F", "10")
-        App.Enter("txt部門T", "20")
-        App.Enter("txt仕入F", "200")
-        App.Enter("txt仕入T", "200")
+        App.Range("部門", "10", "20")
+        App.Range("仕入", "200", "200")
         App.Enter("txtクラスF", "2")
         strSQL = App.Ui(Function() App.Form.Fnc商品_MakeSQL())
         Assert.Contains("A.BUMON BETWEEN 10 AND 20", strSQL)
@@ -88,15 +82,12 @@ Public Class ExtractionTests
 
     <Fact>
     Public Sub ItemNumberAndColourNamesMatchTextWithQuotes()
-        App.Enter("txt品番F", "T'02")
-        App.Enter("txt品番T", "T'02")
+        App.Range("品番", "T'02", "T'02")
         App.FKey(11)
         Assert.Equal(New String() {"2:4902002"}, Extracted())
         App.FKey(3)
-        App.Enter("txtカラー名称F", "It's")
-        App.Enter("txtカラー名称T", "It's")
-        App.Enter("txtサイズ名称F", "S")
-        App.Enter("txtサイズ名称T", "S")
+        App.Range("カラー名称", "It's", "It's")
+        App.Range("サイズ名称", "S", "S")
         App.FKey(11)
         Assert.Equal(New String() {"2:4902002"}, Extracted())
     End Sub
@@ -110,16 +101,14 @@ Public Class ExtractionTests
 
     <Fact>
     Public Sub DeletedProductIsNeverExtracted()
-        App.Enter("txt部門F", "30")
-        App.Enter("txt部門T", "30")
+        App.Range("部門", "30", "30")
         App.FKey(11)
         Assert.Equal(New String() {"3:4903001"}, Extracted())
     End Sub
 
     <Fact>
     Public Sub FailingQueryLeavesTheListAndWritesTheLog()
-        App.Enter("txt部門F", "10")
-        App.Enter("txt部門T", "10")
+        App.Range("部門", "10", "10")
         App.FKey(11)
         Dim strLog As String = Path.Combine(App.Folder, "ERR.log")
         File.Delete(strLog)

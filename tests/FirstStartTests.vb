@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>The first start: no layout file yet, and a staff code the database does not know.</summary>
 Public Class FirstStartApp
-    Implements IDisposable
+    Inherits AppFixture
 
     Public ReadOnly HeaderAtLookup() As String
     Public ReadOnly LayoutWritten As Boolean
@@ -18,10 +18,6 @@ Public Class FirstStartApp
         App.AnswerLookup("2")
         App.AnswerPassword("1234")
         App.WaitShown()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        App.Stop()
     End Sub
 End Class
 

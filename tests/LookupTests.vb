@@ -68,8 +68,7 @@ Public Class LookupTests
 
     <Fact>
     Public Sub ItemNumberLookupIsNarrowedToTheMakerRange()
-        App.Enter("txtメーカF", "2000")
-        App.Enter("txtメーカT", "2000")
+        App.Range("メーカ", "2000", "2000")
         Dim ar As IAsyncResult = Home("txt品番F")
         Assert.Equal({"T'02", "T-01"}, App.AnswerLookup("T-01"))
         App.Await(ar)

@@ -14,8 +14,7 @@ Public Class RangeEntryTests
 
     <Fact>
     Public Sub LeavingCodeBoxesShowsTheirNames()
-        App.Enter("txt部門F", "20")
-        App.Enter("txt部門T", "30")
+        App.Range("部門", "20", "30")
         Assert.Equal("衣料", App.Text("lbl部門F"))
         Assert.Equal("雑貨", App.Text("lbl部門T"))
     End Sub
@@ -28,8 +27,7 @@ Public Class RangeEntryTests
         Assert.Equal("西物産", App.Text("lbl仕入F"))
         Assert.Equal("200", App.Text("txt仕入T"))
         Assert.Equal("西物産", App.Text("lbl仕入T"))
-        App.Enter("txtメーカF", "2000")
-        App.Enter("txtメーカT", "2000")
+        App.Range("メーカ", "2000", "2000")
         Assert.Equal(New String() {"パーカー", "Tシャツ"}, App.Ui(Function() PickFrom("cbo品番F", 1)))
         Assert.Equal("T-01", App.Text("txt品番F"))
         Assert.Equal("Tシャツ", App.Text("lbl品番F"))
@@ -57,8 +55,7 @@ Public Class RangeEntryTests
             App.Enter(astrCases(i, 0), astrCases(i, 1))
             Assert.Equal(astrCases(i, 2), Label(astrCases(i, 0)))
         Next
-        App.Enter("txtメーカF", "2000")
-        App.Enter("txtメーカT", "2000")
+        App.Range("メーカ", "2000", "2000")
         App.Enter("txt品番F", "T-01")
         Assert.Equal("Tシャツ", App.Text("lbl品番F"))
         App.Enter("txt品番F", "ZZ")
@@ -67,10 +64,8 @@ Public Class RangeEntryTests
 
     <Fact>
     Public Sub EmptyBoxGetsTheLayoutsInitialValue()
-        App.Enter("txt仕入F", "")
-        App.Enter("txt仕入T", "")
-        App.Enter("txt品番F", "")
-        App.Enter("txt品番T", "")
+        App.Range("仕入", "", "")
+        App.Range("品番", "", "")
         Assert.Equal("0", App.Text("txt仕入F"))
         Assert.Equal("999999", App.Text("txt仕入T"))
         Assert.Equal("zzzzzzzzzzzzzzz", App.Text("txt品番T"))
@@ -78,8 +73,7 @@ Public Class RangeEntryTests
 
     <Fact>
     Public Sub FromAboveToShowsMessage16AndReturnsToTo()
-        App.Enter("txt部門F", "30")
-        App.Enter("txt部門T", "10")
+        App.Range("部門", "30", "10")
         Assert.Equal("範囲エラー16", App.Ui(Function() App.Form.CntFP.mcntFPstrMsg))
         Assert.Equal("txt部門T", App.Ui(Function() App.Form.ActiveControl.Name))
         App.Enter("txt部門T", "30")

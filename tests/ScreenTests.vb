@@ -14,8 +14,7 @@ Public Class ScreenTests
 
     <Fact>
     Public Sub F3ResetsRangesNamesListAndCount()
-        App.Enter("txt部門F", "20")
-        App.Enter("txt部門T", "20")
+        App.Range("部門", "20", "20")
         App.Enter("txt登録日付F", "2026/01/01")
         App.Enter("txt季節F", "1")
         App.FKey(11)

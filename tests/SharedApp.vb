@@ -1,15 +1,18 @@
-Imports System.IO
-
 ''' <summary>The one main form the tests of the main run share: staff 1 (no password), all items on.</summary>
 Public Class SharedApp
-    Implements IDisposable
+    Inherits AppFixture
 
     Public Sub New()
         App.WriteSettings()
         App.WriteDatabase()
-        File.WriteAllText(App.LayoutFile, App.Layout(), App.ShiftJis)
+        App.WriteLayout()
         App.Start()
     End Sub
+End Class
+
+''' <summary>A started main form, closed when the tests that share it are done.</summary>
+Public MustInherit Class AppFixture
+    Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
         App.Stop()

@@ -8,7 +8,7 @@ Public Class ExitTests
     Public Sub F1ClosesAndWritesStaffAndLevelToTheSettings()
         App.WriteSettings()
         App.WriteDatabase()
-        File.WriteAllText(App.LayoutFile, App.Layout(), App.ShiftJis)
+        App.WriteLayout()
         App.Start()
         Dim ar As IAsyncResult = App.ShiftF1()
         App.AnswerLookup("3")
@@ -31,7 +31,7 @@ Public Class BrokenLayoutTests
     Public Sub BrokenLayoutShowsMessage90AndCloses()
         App.WriteSettings()
         App.WriteDatabase()
-        File.WriteAllText(App.LayoutFile, App.Layout("<Xml店舗>Dummy,対象店舗*:        ,0001", "<Xml店舗>Dummy,対象店舗*:        ,x"), App.ShiftJis)
+        App.WriteLayout(App.Layout("<Xml店舗>Dummy,対象店舗*:        ,0001", "<Xml店舗>Dummy,対象店舗*:        ,x"))
         App.Start(False)
         Assert.Equal("定義ファイル異常90", App.AnswerMessageBox())
         Assert.True(App.WaitEnded())
@@ -48,7 +48,7 @@ Public Class StoreLockTests
         App.WriteSettings()
         App.WriteDatabase("INSERT INTO SNAME VALUES (1, 999, 40, '店舗ロック', 1);" &
                           "INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON) VALUES (1, 0, 4905001, '共通商品', 10);")
-        File.WriteAllText(App.LayoutFile, App.Layout(), App.ShiftJis)
+        App.WriteLayout()
         App.Start()
         For intPass As Integer = 1 To 2
             Assert.Equal({"0", "0", "False", "False"}, App.Ui(Function() New String() {
@@ -65,7 +65,7 @@ End Class
 
 ''' <summary>A single-store setting (処理店舗 2) and system type 1 with a layout in the system folder.</summary>
 Public Class VariantApp
-    Implements IDisposable
+    Inherits AppFixture
 
     Public Sub New()
         Dim strSystemDir As String = Path.Combine(App.Folder, "system")
@@ -76,13 +76,9 @@ Public Class VariantApp
                               s.XmlSYSTEM_DIR = strSystemDir
                           End Sub)
         App.WriteDatabase()
-        File.WriteAllText(App.LayoutFile, App.Layout(), App.ShiftJis)
+        App.WriteLayout()
         File.WriteAllText(Path.Combine(strSystemDir, "H0561MT.xml"), App.Layout("商　品　抽　出", "システム定義"), App.ShiftJis)
         App.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        App.Stop()
     End Sub
 End Class
 
