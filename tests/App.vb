@@ -158,15 +158,24 @@ Public NotInheritable Class App
         Return Nothing
     End Function
 
+    ''' <summary>Raises a control's event as a user's action does, through its protected On method (e.g. "OnDropDown").</summary>
+    Public Shared Sub Raise(ByVal ctlTarget As Control, ByVal strMethod As String, ByVal e As EventArgs)
+        ctlTarget.GetType().GetMethod(strMethod, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(ctlTarget, New Object() {e})
+    End Sub
+
     ''' <summary>A key as Windows Forms hands it on: first to the form (KeyPreview), then to the control.</summary>
     Public Shared Sub Key(ByVal ctlTarget As Control, ByVal keyData As Keys, Optional ByVal blnUp As Boolean = False)
         Dim strMethod As String = If(blnUp, "OnKeyUp", "OnKeyDown")
-        Dim mthKey As MethodInfo = GetType(Control).GetMethod(strMethod, BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim e As New KeyEventArgs(keyData)
         Dim frmOwner As Form = ctlTarget.FindForm()
-        If frmOwner IsNot Nothing AndAlso frmOwner.KeyPreview AndAlso frmOwner IsNot ctlTarget Then mthKey.Invoke(frmOwner, New Object() {e})
-        If Not e.Handled Then mthKey.Invoke(ctlTarget, New Object() {e})
+        If frmOwner IsNot Nothing AndAlso frmOwner.KeyPreview AndAlso frmOwner IsNot ctlTarget Then Raise(frmOwner, strMethod, e)
+        If Not e.Handled Then Raise(ctlTarget, strMethod, e)
     End Sub
+
+    ''' <summary>The main form's header: title, program id, version, store, terminal, staff code and name.</summary>
+    Public Shared Function Header() As String()
+        Return Ui(Function() Form.CntHP.mcntHP_NAME.ToArray())
+    End Function
 
     ''' <summary>Types a code into a box as a user does: focus, text, then Tab on to the next box.</summary>
     Public Shared Sub Enter(ByVal strBox As String, ByVal strText As String)

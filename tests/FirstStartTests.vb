@@ -14,7 +14,7 @@ Public Class FirstStartApp
         App.Start(False)
         Assert.NotNull(App.WaitDialog(GetType(frmMASTER_GET.mfrmMASTER_GET)))
         LayoutWritten = File.Exists(App.LayoutFile)
-        HeaderAtLookup = App.Ui(Function() App.Form.CntHP.mcntHP_NAME.ToArray())
+        HeaderAtLookup = App.Header()
         App.AnswerLookup("2")
         App.AnswerPassword("1234")
         App.WaitShown()
@@ -34,7 +34,7 @@ Public Class FirstStartTests
     <Fact>
     Public Sub UnknownStaffOpensTheLookupAndTheChosenStaffSignsInWithPassword()
         Assert.Equal({"77", "担当者未登録"}, mapp.HeaderAtLookup.Skip(8).ToArray())
-        Assert.Equal({"2", "鈴木"}, App.Ui(Function() App.Form.CntHP.mcntHP_NAME.Skip(8).ToArray()))
+        Assert.Equal({"2", "鈴木"}, App.Header().Skip(8).ToArray())
         Assert.Equal(2L, App.Ui(Function() glngIni担当者))
     End Sub
 

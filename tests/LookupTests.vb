@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 2, 5 and 6: staff sign-in and change, master lookup, calendar.</summary>
 <Collection("Main"), Trait("Run", "Main")>
 Public Class LookupTests
@@ -7,10 +5,6 @@ Public Class LookupTests
     Public Sub New()
         App.Reset()
     End Sub
-
-    Private Shared Function Header() As String()
-        Return App.Ui(Function() App.Form.CntHP.mcntHP_NAME.ToArray())
-    End Function
 
     ''' <summary>Focuses a box and presses Home, which opens a dialog (not waited for).</summary>
     Private Shared Function Home(ByVal strBox As String) As IAsyncResult
@@ -27,14 +21,14 @@ Public Class LookupTests
         App.AnswerLookup("2")
         App.AnswerPassword("1234")
         App.Await(ar)
-        Assert.Equal({"2", "鈴木"}, Header().Skip(8).ToArray())
+        Assert.Equal({"2", "鈴木"}, App.Header().Skip(8).ToArray())
         Assert.Equal(2L, App.Ui(Function() glngIni担当者))
         Assert.Equal(9, App.Ui(Function() gintIni担当Level))
         ar = App.ShiftF1()
         App.AnswerLookup("1")
         App.Await(ar)
         Assert.Null(App.WaitDialog(GetType(cls共通.mFrmPassWord), 1))
-        Assert.Equal({"1", "佐藤"}, Header().Skip(8).ToArray())
+        Assert.Equal({"1", "佐藤"}, App.Header().Skip(8).ToArray())
         Assert.Equal(1, App.Ui(Function() gintIni担当Level))
     End Sub
 
@@ -46,7 +40,7 @@ Public Class LookupTests
         Assert.Equal("パスワード違い32", App.AnswerMessageBox())
         App.AnswerLookup(Nothing)
         App.Await(ar)
-        Assert.Equal("佐藤", Header()(9))
+        Assert.Equal("佐藤", App.Header()(9))
         Assert.Equal(1L, App.Ui(Function() glngIni担当者))
         ar = App.ShiftF1()
         App.AnswerLookup("1")
@@ -90,7 +84,7 @@ Public Class LookupTests
         App.Ui(Sub() App.Ctl(Of TextBox)("txt部門F").Focus())
         Dim ar As IAsyncResult = App.UiLater(Sub()
                         Dim lbl As Label = App.Ctl(Of Label)("lblクラス")
-                        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                        App.Raise(lbl, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                     End Sub)
         Assert.Equal({"1", "2"}, App.AnswerLookup("2"))
         App.Await(ar)
@@ -107,7 +101,7 @@ Public Class LookupTests
         Assert.NotNull(frm)
         Assert.Equal(#3/10/2026#, App.Ui(Function() frm.mclMCalender1.SelectionStart))
         Assert.Equal(Day.Sunday, App.Ui(Function() frm.mclMCalender1.FirstDayOfWeek))
-        App.Ui(Sub() GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.mclMCalender1, New Object() {New DateRangeEventArgs(#4/1/2026#, #4/1/2026#)}))
+        App.Ui(Sub() App.Raise(frm.mclMCalender1, "OnDateSelected", New DateRangeEventArgs(#4/1/2026#, #4/1/2026#)))
         App.Await(ar)
         Assert.Equal("2026/04/01", App.Text("txt登録日付F"))
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 3 and 4: names, initial values, range check, copy, combos, rejected values.</summary>
 <Collection("Main"), Trait("Run", "Main")>
 Public Class RangeEntryTests
@@ -36,11 +34,10 @@ Public Class RangeEntryTests
     ''' <summary>Opens a combo's list, picks entry intIndex and returns the names it listed.</summary>
     Private Shared Function PickFrom(ByVal strCombo As String, ByVal intIndex As Integer) As String()
         Dim cbo As ComboBox = App.Ctl(Of ComboBox)(strCombo)
-        Dim flgs As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        GetType(ComboBox).GetMethod("OnDropDown", flgs).Invoke(cbo, New Object() {EventArgs.Empty})
+        App.Raise(cbo, "OnDropDown", EventArgs.Empty)
         Dim astrNames() As String = cbo.Items.Cast(Of DataRowView).Select(Function(r) r("NM").ToString).ToArray()
         cbo.SelectedIndex = intIndex
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", flgs).Invoke(cbo, New Object() {EventArgs.Empty})
+        App.Raise(cbo, "OnSelectionChangeCommitted", EventArgs.Empty)
         Return astrNames
     End Function
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 1 (layout), 10, 11 and 12 on the shared form: F3, mode buttons, settings screen, keys.</summary>
 <Collection("Main"), Trait("Run", "Main")>
 Public Class ScreenTests

@@ -3,7 +3,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsHeaderKeysAndFilledCombos()
-        Dim astrHeader() As String = App.Ui(Function() App.Form.CntHP.mcntHP_NAME.ToArray())
+        Dim astrHeader() As String = App.Header()
         Assert.Equal("商　品　抽　出", astrHeader(0))
         Assert.Equal("H0561MT", astrHeader(1))
         Assert.Equal("1", astrHeader(8))

@@ -101,7 +101,7 @@ Public Class VariantTests
 
     <Fact>
     Public Sub SystemTypeOneReadsTheLayoutFromTheSystemFolder()
-        Assert.Equal("システム定義", App.Ui(Function() App.Form.CntHP.mcntHP_NAME(0)))
+        Assert.Equal("システム定義", App.Header()(0))
     End Sub
 
 End Class
