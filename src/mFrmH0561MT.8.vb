@@ -348,6 +348,7 @@ Partial Public Class mFrmH0561MT
             Case CntFP.cntFncF17
                 frmChkKbn = New FrmH0561MT_設定
                 Call frmChkKbn.ShowDialog()
+                frmChkKbn.Dispose()
                 frmChkKbn = Nothing
                 CntFP.cntsubFP_Disp(1)
 
@@ -434,14 +435,6 @@ Partial Public Class mFrmH0561MT
                 .mlngInCond1_To = 99999
             End If
 
-            If .mblnInCond1_Flag = True Then
-                .Height = 500
-
-                If .mblnInCond2_Flag = True Then
-                    .Height = 525
-                End If
-            End If
-
             ' Only master 30 is narrowed by the maker codes already entered on this screen.
             If intMAIN = 30 Then
 
@@ -458,7 +451,7 @@ Partial Public Class mFrmH0561MT
                 Else
 
                     'メーカーFromToが同じor最後の場合
-                    If gudt項目Data(4).mintToTxtFlag = 0 Or CType(Me.txtメーカF.Text, Integer) = CType(Me.txtメーカT.Text, Integer) Then
+                    If gudt項目Data(4).mintToTxtFlag = 0 OrElse CType(Me.txtメーカF.Text, Integer) = CType(Me.txtメーカT.Text, Integer) Then
 
                         ' With no To box, or equal From and To codes, the range is the single From
                         ' code.
@@ -477,6 +470,14 @@ Partial Public Class mFrmH0561MT
                     End If
                 End If
 
+            End If
+
+            If .mblnInCond1_Flag = True Then
+                .Height = 500
+
+                If .mblnInCond2_Flag = True Then
+                    .Height = 525
+                End If
             End If
 
             'Homeキー在庫管理選択禁止フラグ解除
@@ -629,6 +630,7 @@ Partial Public Class mFrmH0561MT
             End If
         End With
         '↑↑DATE 2015.08.20 DEBUG 89
+        frmMASTER_GET.Dispose()
         frmMASTER_GET = Nothing
     End Sub
 
