@@ -485,6 +485,7 @@ Chk_Cancel:
             End If
 
         End With
+        cntFrmMCalendar.Dispose()
         cntFrmMCalendar = Nothing
         Refresh()
 
