@@ -245,7 +245,7 @@ Partial Public Class mFrmH0561MT
             ' can pass it on.
             gcntTextBox(intLoop).Tag = intLoop
 
-            If Not gcntTextBox(intLoop) Is Nothing Then
+            If Not gcntTextBox(intLoop) Is Nothing AndAlso gcntTextBox(intLoop) IsNot gcntTextBox(intLoop - 1) Then
                 AddHandler gcntTextBox(intLoop).Leave, AddressOf subTextBox_Leave
                 AddHandler gcntTextBox(intLoop).GotFocus, AddressOf subTextBox_GotFocus
                 AddHandler gcntTextBox(intLoop).MouseClick, AddressOf subTextBox_MouseClick
@@ -561,7 +561,7 @@ Partial Public Class mFrmH0561MT
 
         ' The selected tab is filled with Transparent, so its background is left as drawn. Other
         ' tabs get a white fill.
-        If e.State = DrawItemState.Selected Then
+        If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
             brushFore = Brushes.Red
             brushBack = Brushes.Transparent
         Else
