@@ -112,7 +112,7 @@ Module ModH0561MT_Main
 
     '検索処理区分(gint処理)
     Public Enum gc処理
-        商品売上 = 1
+        商品のみ = 1
     End Enum
     '----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
     'チェックボックス個別項目定数(商品-抽出方法)
@@ -154,7 +154,7 @@ Module ModH0561MT_Main
     ''' </summary>
     Public glngIni担当者 As Int64  '担当者（レジ担当者）
     '###1023 担当者を64Bitに変更
-    Public gintInt複数起動 As Integer '複数起動フラグ
+    Public gintIni複数起動 As Integer '複数起動フラグ
 
     Public gint処理 As Integer 'Call時の条件
 

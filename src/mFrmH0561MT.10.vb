@@ -108,7 +108,7 @@ Partial Public Class mFrmH0561MT
 
         If gblnChk_Cancel Or Me.txt仕入T.NnsErrValue Then
         Else
-            Dim lngSiire As Integer
+            Dim intSiire As Integer
 
             If Me.txt仕入T.Text = vbNullString Then
                 Me.txt仕入T.Text = gudt項目Data(3).mlngInitTo
@@ -128,8 +128,8 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                lngSiire = CInt(Me.txt仕入T.Text)
-                lbl仕入T.Text = fncSiire_Nm_Get(lngSiire)
+                intSiire = CInt(Me.txt仕入T.Text)
+                lbl仕入T.Text = fncSiire_Nm_Get(intSiire)
 
                 ' Clears an earlier reversed-range message once the range is in order.
                 CntFP.mcntFPstrMsg = ""
@@ -712,7 +712,7 @@ Partial Public Class mFrmH0561MT
 
         If gblnChk_Cancel Or Me.txt店舗T.NnsErrValue Then
         Else
-            Dim lngTanto As Integer
+            Dim intTenpo As Integer
 
             If Me.txt店舗T.Text = vbNullString Then
                 Me.txt店舗T.Text = gudt項目Data(1).mlngInitTo
@@ -731,8 +731,8 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                lngTanto = CInt(Me.txt店舗T.Text)
-                Me.lbl店舗T.Text = fncTenpo_Nm_Get(lngTanto)
+                intTenpo = CInt(Me.txt店舗T.Text)
+                Me.lbl店舗T.Text = fncTenpo_Nm_Get(intTenpo)
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)

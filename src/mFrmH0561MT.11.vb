@@ -17,9 +17,9 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim lngTanto As Integer
-            lngTanto = CInt(txt担当者F.Text)
-            lbl担当者F.Text = fncTanto_Nm_Get(lngTanto)
+            Dim intTanto As Integer
+            intTanto = CInt(txt担当者F.Text)
+            lbl担当者F.Text = fncTanto_Nm_Get(intTanto)
 
             If gblnFromTo = True Then
                 txt担当者T.Text = txt担当者F.Text
@@ -49,7 +49,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim lngTanto As Integer
+            Dim intTanto As Integer
             ' A From code greater than the To code puts message 16,16 in panel slot 5 and keeps
             ' focus on To. A valid range clears that message.
             If CInt(txt担当者F.Text) > CInt(txt担当者T.Text) Then
@@ -60,8 +60,8 @@ Partial Public Class mFrmH0561MT
                     gblnERR_On = True
                 End With
             Else
-                lngTanto = CInt(txt担当者T.Text)
-                lbl担当者T.Text = fncTanto_Nm_Get(lngTanto)
+                intTanto = CInt(txt担当者T.Text)
+                lbl担当者T.Text = fncTanto_Nm_Get(intTanto)
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
@@ -342,11 +342,11 @@ Chk_Cancel:
     End Sub
 
     Private Sub cbo部門F_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.SelectionChangeCommitted
-        Dim drwTanto As System.Data.DataRow
+        Dim drwBumon As System.Data.DataRow
 
-        drwTanto = gdtbBumon.Rows(cbo部門F.SelectedIndex)
-        Me.txt部門F.Text = Format(CInt(drwTanto("CD")), "####0")
-        lbl部門F.Text = fncBumon_Nm_Get(CInt(drwTanto("CD")))
+        drwBumon = gdtbBumon.Rows(cbo部門F.SelectedIndex)
+        Me.txt部門F.Text = Format(CInt(drwBumon("CD")), "####0")
+        lbl部門F.Text = fncBumon_Nm_Get(CInt(drwBumon("CD")))
 
         With gudt項目Data(2)
             If .mintCopyFlag = 1 Then
@@ -357,11 +357,11 @@ Chk_Cancel:
     End Sub
 
     Private Sub cbo部門T_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門T.SelectionChangeCommitted
-        Dim drwTanto As System.Data.DataRow
+        Dim drwBumon As System.Data.DataRow
 
-        drwTanto = gdtbBumon.Rows(cbo部門T.SelectedIndex)
-        Me.txt部門T.Text = Format(CInt(drwTanto("CD")), "####0")
-        lbl部門T.Text = fncBumon_Nm_Get(CInt(drwTanto("CD")))
+        drwBumon = gdtbBumon.Rows(cbo部門T.SelectedIndex)
+        Me.txt部門T.Text = Format(CInt(drwBumon("CD")), "####0")
+        lbl部門T.Text = fncBumon_Nm_Get(CInt(drwBumon("CD")))
     End Sub
 
 #End Region

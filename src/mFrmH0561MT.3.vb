@@ -99,7 +99,7 @@ Partial Public Class mFrmH0561MT
         gstrIni端末名称 = gobjCommDB.Xml初期設定.Xml端末名称
         glngIni担当者 = gobjCommDB.Xml初期設定.Xml担当者
 
-        gintInt複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
+        gintIni複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
 
         gstrIniオラクル = gobjCommDB.Xml初期設定.Xmlオラクル
 
@@ -183,7 +183,7 @@ Partial Public Class mFrmH0561MT
 
     End Sub
 
-    Private Sub FrmH0561MT_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub mFrmH0561MT_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         'Load中に閉じた場合は何もしない
         If IsDisposed Then Exit Sub
@@ -472,7 +472,7 @@ Partial Public Class mFrmH0561MT
         lblMemo1.Text = Nothing
     End Sub
 
-    Private Sub rbn全対象_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品売上.CheckedChanged
+    Private Sub rbn商品売上_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品売上.CheckedChanged
         If rbn商品売上.Checked Then
             rbn商品売上.ForeColor = Color.Red
             ' Mode 3 uses both tabs; mode 1 is product only and mode 2 is sales only.
@@ -483,11 +483,11 @@ Partial Public Class mFrmH0561MT
         End If
     End Sub
 
-    Private Sub rbn全対象_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品売上.GotFocus
+    Private Sub rbn商品売上_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品売上.GotFocus
         lblMemo1.Text = Nothing
     End Sub
 
-    Private Sub rbn顧客のみ_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品のみ.CheckedChanged
+    Private Sub rbn商品のみ_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品のみ.CheckedChanged
         If rbn商品のみ.Checked Then
             rbn商品のみ.ForeColor = Color.Red
             gint処理 = 1
@@ -497,7 +497,7 @@ Partial Public Class mFrmH0561MT
         End If
     End Sub
 
-    Private Sub rbn顧客のみ_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品のみ.GotFocus
+    Private Sub rbn商品のみ_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbn商品のみ.GotFocus
         lblMemo1.Text = Nothing
     End Sub
 
@@ -531,7 +531,7 @@ Partial Public Class mFrmH0561MT
         End Select
     End Sub
 
-    Private Sub Tab選択Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles Tab選択.Selected
+    Private Sub Tab選択_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles Tab選択.Selected
         ' Holds the tab to the mode. Mode 1 allows only tab 0, mode 2 only tab 1, and mode 3
         ' allows both.
         Select Case Tab選択.SelectedIndex
@@ -573,7 +573,7 @@ Partial Public Class mFrmH0561MT
         e.Graphics.DrawString(strTabText, e.Font, brushFore, rectText, sfText)
     End Sub
 
-    Private Sub FrmH0561MT_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub mFrmH0561MT_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.ShiftKey Then
             CntFP.cntsubFP_Disp(2)
         ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
@@ -602,7 +602,7 @@ Partial Public Class mFrmH0561MT
         End If
     End Sub
 
-    Private Sub FrmH0561MT_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub mFrmH0561MT_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.ShiftKey Then
             CntFP.cntsubFP_Disp(1)
         End If

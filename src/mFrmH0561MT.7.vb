@@ -18,7 +18,7 @@ Partial Public Class mFrmH0561MT
 		' Each condition is appended with a leading " AND ", so a non-empty result starts with "
 		' AND " and the caller must join it after its own fixed condition. An empty string means
 		' no filter applies.
-		Dim mstrWhere As String = ""
+		Dim strWhere As String = ""
 
 		' Only items whose mintFlag is 1 are read. An index with no Case below, such as 15, adds
 		' nothing.
@@ -37,53 +37,53 @@ Partial Public Class mFrmH0561MT
 						ElseIf CInt(Me.txt店舗F.Text) = CInt(Me.txt店舗T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							' A single-box item (mintToTxtFlag = 0) filters on the From value even
 							' when To differs.
-							mstrWhere = mstrWhere & " AND " & " A.TENPO" & " = " & CInt(Me.txt店舗F.Text)
+							strWhere = strWhere & " AND " & " A.TENPO" & " = " & CInt(Me.txt店舗F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.TENPO" & " BETWEEN " & CInt(Me.txt店舗F.Text) & " AND " & CInt(Me.txt店舗T.Text)
+							strWhere = strWhere & " AND " & " A.TENPO" & " BETWEEN " & CInt(Me.txt店舗F.Text) & " AND " & CInt(Me.txt店舗T.Text)
 						End If
 						'部門-----------------------------------------------------------------------------------------------------
 					Case 2
 						If CInt(Me.txt部門F.Text) = 0 And CInt(Me.txt部門T.Text) = 9999 Then
 						ElseIf CInt(Me.txt部門F.Text) = CInt(Me.txt部門T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.BUMON" & " = " & CInt(Me.txt部門F.Text)
+							strWhere = strWhere & " AND " & " A.BUMON" & " = " & CInt(Me.txt部門F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.BUMON" & " BETWEEN " & CInt(Me.txt部門F.Text) & " AND " & CInt(Me.txt部門T.Text)
+							strWhere = strWhere & " AND " & " A.BUMON" & " BETWEEN " & CInt(Me.txt部門F.Text) & " AND " & CInt(Me.txt部門T.Text)
 						End If
 
 						'仕入先--------------------------------------------------------------------------------------
 					Case 3
 						If CInt(Me.txt仕入F.Text) = 0 And CInt(Me.txt仕入T.Text) = 999999 Then
 						ElseIf CInt(Me.txt仕入F.Text) = CInt(Me.txt仕入T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.SIIRE" & " = " & CInt(Me.txt仕入F.Text)
+							strWhere = strWhere & " AND " & " A.SIIRE" & " = " & CInt(Me.txt仕入F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.SIIRE" & " BETWEEN " & CInt(Me.txt仕入F.Text) & " AND " & CInt(Me.txt仕入T.Text)
+							strWhere = strWhere & " AND " & " A.SIIRE" & " BETWEEN " & CInt(Me.txt仕入F.Text) & " AND " & CInt(Me.txt仕入T.Text)
 						End If
 
 						'メーカー-----------------------------------------------------------------------------------
 					Case 4
 						If CInt(Me.txtメーカF.Text) = 0 And CInt(Me.txtメーカT.Text) = 999999999 Then
 						ElseIf CInt(Me.txtメーカF.Text) = CInt(Me.txtメーカT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.MAKER" & " = " & CInt(Me.txtメーカF.Text)
+							strWhere = strWhere & " AND " & " A.MAKER" & " = " & CInt(Me.txtメーカF.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.MAKER" & " BETWEEN " & CInt(Me.txtメーカF.Text) & " AND " & CInt(Me.txtメーカT.Text)
+							strWhere = strWhere & " AND " & " A.MAKER" & " BETWEEN " & CInt(Me.txtメーカF.Text) & " AND " & CInt(Me.txtメーカT.Text)
 						End If
 
 						'クラス-------------------------------------------------------------------------------------------
 					Case 5
 						If CInt(Me.txtクラスF.Text) = 0 And CInt(Me.txtクラスT.Text) = 9999 Then
 						ElseIf CInt(Me.txtクラスF.Text) = CInt(Me.txtクラスT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.CLASS" & " = " & CInt(Me.txtクラスF.Text)
+							strWhere = strWhere & " AND " & " A.CLASS" & " = " & CInt(Me.txtクラスF.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.CLASS" & " BETWEEN " & CInt(Me.txtクラスF.Text) & " AND " & CInt(Me.txtクラスT.Text)
+							strWhere = strWhere & " AND " & " A.CLASS" & " BETWEEN " & CInt(Me.txtクラスF.Text) & " AND " & CInt(Me.txtクラスT.Text)
 						End If
 
 						'レポート------------------------------------------------------------------------------------------
 					Case 6
 						If CInt(Me.txtレポートF.Text) = 0 And CInt(Me.txtレポートT.Text) = 9999 Then
 						ElseIf CInt(Me.txtレポートF.Text) = CInt(Me.txtレポートT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.REPOT" & " = " & CInt(Me.txtレポートF.Text)
+							strWhere = strWhere & " AND " & " A.REPOT" & " = " & CInt(Me.txtレポートF.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.REPOT" & " BETWEEN " & CInt(Me.txtレポートF.Text) & " AND " & CInt(Me.txtレポートT.Text)
+							strWhere = strWhere & " AND " & " A.REPOT" & " BETWEEN " & CInt(Me.txtレポートF.Text) & " AND " & CInt(Me.txtレポートT.Text)
 						End If
 						'商品コード------------------------------------------------------------------------------------
 					Case 7
@@ -91,26 +91,26 @@ Partial Public Class mFrmH0561MT
 						' allows (2147483647). CInt would overflow here.
 						If CLng(Me.txt商品F.Text) = 0 And CLng(Me.txt商品T.Text) = 9999999999999 Then
 						ElseIf CLng(Me.txt商品F.Text) = CLng(Me.txt商品T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.CD   " & " = " & CLng(Me.txt商品F.Text)
+							strWhere = strWhere & " AND " & " A.CD   " & " = " & CLng(Me.txt商品F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.CD   " & " BETWEEN " & CLng(Me.txt商品F.Text) & " AND " & CLng(Me.txt商品T.Text)
+							strWhere = strWhere & " AND " & " A.CD   " & " BETWEEN " & CLng(Me.txt商品F.Text) & " AND " & CLng(Me.txt商品T.Text)
 						End If
 						'担当者-----------------------------------------------------------------------------------------
 					Case 8
 						If CLng(Me.txt担当者F.Text) = 0 And CLng(Me.txt担当者T.Text) = 99999 Then
 						ElseIf CLng(Me.txt担当者F.Text) = CLng(Me.txt担当者T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.TANTO" & " = " & CLng(Me.txt担当者F.Text)
+							strWhere = strWhere & " AND " & " A.TANTO" & " = " & CLng(Me.txt担当者F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.TANTO" & " BETWEEN " & CLng(Me.txt担当者F.Text) & " AND " & CLng(Me.txt担当者T.Text)
+							strWhere = strWhere & " AND " & " A.TANTO" & " BETWEEN " & CLng(Me.txt担当者F.Text) & " AND " & CLng(Me.txt担当者T.Text)
 						End If
 
 						'棚番号-----------------------------------------------------------------------------------------------
 					Case 9
 						If CInt(Me.txt棚番号F.Text) = 0 And CInt(Me.txt棚番号T.Text) = 99999999 Then
 						ElseIf CInt(Me.txt棚番号F.Text) = CInt(Me.txt棚番号T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.TANABAN" & " = " & CInt(Me.txt棚番号F.Text)
+							strWhere = strWhere & " AND " & " A.TANABAN" & " = " & CInt(Me.txt棚番号F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.TANABAN" & " BETWEEN " & CInt(Me.txt棚番号F.Text) & " AND " & CInt(Me.txt棚番号T.Text)
+							strWhere = strWhere & " AND " & " A.TANABAN" & " BETWEEN " & CInt(Me.txt棚番号F.Text) & " AND " & CInt(Me.txt棚番号T.Text)
 						End If
 
 						'登録日付---------------------------------------------------------------------
@@ -119,18 +119,18 @@ Partial Public Class mFrmH0561MT
 						' "1234/56/78" becomes 12345678. The full-range check is 0 to 99999999.
 						If CInt(Replace(Me.txt登録日付F.Text, "/", "")) = 0 And CInt(Replace(Me.txt登録日付T.Text, "/", "")) = 99999999 Then
 						ElseIf CInt(Replace(Me.txt登録日付F.Text, "/", "")) = CInt(Replace(Me.txt登録日付T.Text, "/", "")) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.SETDATE = " & CInt(Replace(Me.txt登録日付F.Text, "/", ""))
+							strWhere = strWhere & " AND " & " A.SETDATE = " & CInt(Replace(Me.txt登録日付F.Text, "/", ""))
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.SETDATE BETWEEN " & CInt(Replace(Me.txt登録日付F.Text, "/", "")) & " AND " & CInt(Replace(Me.txt登録日付T.Text, "/", ""))
+							strWhere = strWhere & " AND " & " A.SETDATE BETWEEN " & CInt(Replace(Me.txt登録日付F.Text, "/", "")) & " AND " & CInt(Replace(Me.txt登録日付T.Text, "/", ""))
 						End If
 
 						'最終売上日-----------------------------------------------------------------------------------------
 					Case 11
 						If CInt(Replace(Me.txt最終売上F.Text, "/", "")) = 0 And CInt(Replace(Me.txt最終売上T.Text, "/", "")) = 99999999 Then
 						ElseIf CInt(Replace(Me.txt最終売上F.Text, "/", "")) = CInt(Replace(Me.txt最終売上T.Text, "/", "")) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.UDATE = " & CInt(Replace(Me.txt最終売上F.Text, "/", ""))
+							strWhere = strWhere & " AND " & " A.UDATE = " & CInt(Replace(Me.txt最終売上F.Text, "/", ""))
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.UDATE BETWEEN " & CInt(Replace(Me.txt最終売上F.Text, "/", "")) & " AND " & CInt(Replace(Me.txt最終売上T.Text, "/", ""))
+							strWhere = strWhere & " AND " & " A.UDATE BETWEEN " & CInt(Replace(Me.txt最終売上F.Text, "/", "")) & " AND " & CInt(Replace(Me.txt最終売上T.Text, "/", ""))
 						End If
 
 						'品番------------------------------------------------------------------
@@ -144,44 +144,44 @@ Partial Public Class mFrmH0561MT
 						' untrimmed here.
 						If Me.txt品番F.Text = Me.txt品番T.Text Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							' Quotes are doubled so the text stays inside the SQL string literal.
-							mstrWhere = mstrWhere & " AND " & " NVL(A.HINBAN,' ')" & " = " & "'" & Replace(Me.txt品番F.Text, "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.HINBAN,' ')" & " = " & "'" & Replace(Me.txt品番F.Text, "'", "''") & "'"
 						Else
-							mstrWhere = mstrWhere & " AND " & " NVL(A.HINBAN,' ')" & " BETWEEN " & "'" & Replace(Me.txt品番F.Text, "'", "''") & "'" & " AND " & "'" & Replace(Me.txt品番T.Text, "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.HINBAN,' ')" & " BETWEEN " & "'" & Replace(Me.txt品番F.Text, "'", "''") & "'" & " AND " & "'" & Replace(Me.txt品番T.Text, "'", "''") & "'"
 						End If
 
 						'カラーNO--------------------------------------------------------------------------------------------
 					Case 13
 						If CInt(Me.txtカラーF.Text) = 0 And CInt(Me.txtカラーT.Text) = 9999 Then
 						ElseIf CInt(Me.txtカラーF.Text) = CInt(Me.txtカラーT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.COLONO" & " = " & CInt(Me.txtカラーF.Text)
+							strWhere = strWhere & " AND " & " A.COLONO" & " = " & CInt(Me.txtカラーF.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.COLONO" & " BETWEEN " & CInt(Me.txtカラーF.Text) & " AND " & CInt(Me.txtカラーT.Text)
+							strWhere = strWhere & " AND " & " A.COLONO" & " BETWEEN " & CInt(Me.txtカラーF.Text) & " AND " & CInt(Me.txtカラーT.Text)
 						End If
 						'サイズ----------------------------------------------------------------------------------------------
 					Case 14
 						If CInt(Me.txtサイズF.Text) = 0 And CInt(Me.txtサイズT.Text) = 9999 Then
 						ElseIf CInt(Me.txtサイズF.Text) = CInt(Me.txtサイズT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.SIZENO" & " = " & CInt(Me.txtサイズF.Text)
+							strWhere = strWhere & " AND " & " A.SIZENO" & " = " & CInt(Me.txtサイズF.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.SIZENO" & " BETWEEN " & CInt(Me.txtサイズF.Text) & " AND " & CInt(Me.txtサイズT.Text)
+							strWhere = strWhere & " AND " & " A.SIZENO" & " BETWEEN " & CInt(Me.txtサイズF.Text) & " AND " & CInt(Me.txtサイズT.Text)
 						End If
 
 						'速報在庫-------------------------------------------------------------------------
 					Case 16
 						If CInt(Me.txt速報在庫F.Text) = 0 And CInt(Me.txt速報在庫T.Text) = 9999 Then
 						ElseIf CInt(Me.txt速報在庫F.Text) = CInt(Me.txt速報在庫T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.ZKOSU" & " = " & CInt(Me.txt速報在庫F.Text)
+							strWhere = strWhere & " AND " & " A.ZKOSU" & " = " & CInt(Me.txt速報在庫F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.ZKOSU" & " BETWEEN " & CInt(Me.txt速報在庫F.Text) & " AND " & CInt(Me.txt速報在庫T.Text)
+							strWhere = strWhere & " AND " & " A.ZKOSU" & " BETWEEN " & CInt(Me.txt速報在庫F.Text) & " AND " & CInt(Me.txt速報在庫T.Text)
 						End If
 
 						'季節-----------------------------------------------------------------------------------------------
 					Case 17
 						If CInt(Me.txt季節F.Text) = 0 And CInt(Me.txt季節T.Text) = 9999 Then
 						ElseIf CInt(Me.txt季節F.Text) = CInt(Me.txt季節T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.KISETU" & " = " & CInt(Me.txt季節F.Text)
+							strWhere = strWhere & " AND " & " A.KISETU" & " = " & CInt(Me.txt季節F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.KISETU" & " BETWEEN " & CInt(Me.txt季節F.Text) & " AND " & CInt(Me.txt季節T.Text)
+							strWhere = strWhere & " AND " & " A.KISETU" & " BETWEEN " & CInt(Me.txt季節F.Text) & " AND " & CInt(Me.txt季節T.Text)
 						End If
 
 						'カラー----------------------------------------------------------------------------------
@@ -192,18 +192,18 @@ Partial Public Class mFrmH0561MT
 						ElseIf Trim(Me.txtカラー名称F.Text) = Trim(Me.txtカラー名称T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							' Trimmed text is compared against NVL(A.COLOR,' '), so a null colour
 							' name is treated as a single space.
-							mstrWhere = mstrWhere & " AND " & " NVL(A.COLOR,' ')" & " = " & "'" & Replace(Trim(Me.txtカラー名称F.Text), "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.COLOR,' ')" & " = " & "'" & Replace(Trim(Me.txtカラー名称F.Text), "'", "''") & "'"
 						Else
-							mstrWhere = mstrWhere & " AND " & " NVL(A.COLOR,' ')" & " BETWEEN " & "'" & Replace(Trim(Me.txtカラー名称F.Text), "'", "''") & "'" & " AND " & "'" & Replace(Trim(Me.txtカラー名称T.Text), "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.COLOR,' ')" & " BETWEEN " & "'" & Replace(Trim(Me.txtカラー名称F.Text), "'", "''") & "'" & " AND " & "'" & Replace(Trim(Me.txtカラー名称T.Text), "'", "''") & "'"
 						End If
 
 						'サイズ--------------------------------------------------------------------------
 					Case 19
 						If Trim(Me.txtサイズ名称F.Text) = "" And Trim(Me.txtサイズ名称T.Text) = "zzzzzzzzzz" Then
 						ElseIf Trim(Me.txtサイズ名称F.Text) = Trim(Me.txtサイズ名称T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " NVL(A.SSIZE,' ')" & " = " & "'" & Replace(Trim(Me.txtサイズ名称F.Text), "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.SSIZE,' ')" & " = " & "'" & Replace(Trim(Me.txtサイズ名称F.Text), "'", "''") & "'"
 						Else
-							mstrWhere = mstrWhere & " AND " & " NVL(A.SSIZE,' ')" & " BETWEEN " & "'" & Replace(Trim(Me.txtサイズ名称F.Text), "'", "''") & "'" & " AND " & "'" & Replace(Trim(Me.txtサイズ名称T.Text), "'", "''") & "'"
+							strWhere = strWhere & " AND " & " NVL(A.SSIZE,' ')" & " BETWEEN " & "'" & Replace(Trim(Me.txtサイズ名称F.Text), "'", "''") & "'" & " AND " & "'" & Replace(Trim(Me.txtサイズ名称T.Text), "'", "''") & "'"
 						End If
 
 						'免税区分---------------------------------------------------------------------
@@ -211,9 +211,9 @@ Partial Public Class mFrmH0561MT
 						' The tax-exemption class is one digit, so its full range is 0 to 9.
 						If CInt(Me.txt免税区分F.Text) = 0 And CInt(Me.txt免税区分T.Text) = 9 Then
 						ElseIf CInt(Me.txt免税区分F.Text) = CInt(Me.txt免税区分T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
-							mstrWhere = mstrWhere & " AND " & " A.MENKUBN" & " = " & CInt(Me.txt免税区分F.Text)
+							strWhere = strWhere & " AND " & " A.MENKUBN" & " = " & CInt(Me.txt免税区分F.Text)
 						Else
-							mstrWhere = mstrWhere & " AND " & " A.MENKUBN" & " BETWEEN " & CInt(Me.txt免税区分F.Text) & " AND " & CInt(Me.txt免税区分T.Text)
+							strWhere = strWhere & " AND " & " A.MENKUBN" & " BETWEEN " & CInt(Me.txt免税区分F.Text) & " AND " & CInt(Me.txt免税区分T.Text)
 						End If
 						'-----------------------------------------------------------------------------------
 					Case Else
@@ -221,7 +221,7 @@ Partial Public Class mFrmH0561MT
 			End If
 		Next i
 		' Conditions appear in item-number order, whatever order the flags were set in.
-		Return mstrWhere
+		Return strWhere
 	End Function
 #End Region
 

@@ -80,10 +80,10 @@ Partial Public Class mFrmH0561MT
         ' cleared flag even when the query then fails.
         Call Sub前回抽出_Reset()
 
-        ' Only 商品売上 runs a query. Any other gint処理 value just clears the NEW flags.
+        ' Only 商品のみ runs a query. Any other gint処理 value just clears the NEW flags.
         Select Case gint処理
 
-            Case gc処理.商品売上
+            Case gc処理.商品のみ
 
                 strSQL = Fnc商品_MakeSQL()
                 ' On a failed query, the result table is not handed to Sub商品_DataTable_Set. Exit

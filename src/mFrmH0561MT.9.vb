@@ -16,7 +16,7 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Public Function fncColor_Nm_Get(intCd As Integer) As String
 
-        Dim dtmrow_dm As DataRow
+        Dim drw As DataRow
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
@@ -27,10 +27,10 @@ Partial Public Class mFrmH0561MT
         key(0) = intCd
         ' Rows.Find searches on the table's primary key, which must be a single column holding the
         ' colour code. Find throws if the table has no primary key.
-        dtmrow_dm = gdtbColor.Rows.Find(key)
+        drw = gdtbColor.Rows.Find(key)
 
-        If dtmrow_dm Is Nothing Then Exit Function
-        strCD_nm = dtmrow_dm.Item("NM").ToString
+        If drw Is Nothing Then Exit Function
+        strCD_nm = drw.Item("NM").ToString
 
         Return strCD_nm
     End Function
@@ -297,17 +297,17 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Public Function fncClass_Nm_Get(intCd As Integer) As String
 
-        Dim dtmrow_dm As DataRow
+        Dim drw As DataRow
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
         If gudt項目Data(5).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
-        dtmrow_dm = gdtbClass.Rows.Find(key)
+        drw = gdtbClass.Rows.Find(key)
 
-        If dtmrow_dm Is Nothing Then Exit Function
-        strCD_nm = dtmrow_dm.Item("NM").ToString
+        If drw Is Nothing Then Exit Function
+        strCD_nm = drw.Item("NM").ToString
 
         Return strCD_nm
     End Function
@@ -543,18 +543,18 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Public Function fncSize_Nm_Get(intCd As Integer) As String
 
-        Dim dtmrow_dm As DataRow
+        Dim drw As DataRow
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
         If gudt項目Data(14).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
-        dtmrow_dm = gdtbSize.Rows.Find(key)
+        drw = gdtbSize.Rows.Find(key)
 
-        If dtmrow_dm Is Nothing Then Exit Function
+        If drw Is Nothing Then Exit Function
 
-        strCD_nm = dtmrow_dm.Item("NM").ToString
+        strCD_nm = drw.Item("NM").ToString
         Return strCD_nm
     End Function
 
@@ -782,17 +782,17 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Public Function fncMaker_Nm_Get(intCd As Integer) As String
 
-        Dim dtmrow_dm As DataRow
+        Dim drw As DataRow
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
         If gudt項目Data(4).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
-        dtmrow_dm = gdtbMaker.Rows.Find(key)
+        drw = gdtbMaker.Rows.Find(key)
 
-        If dtmrow_dm Is Nothing Then Exit Function
-        strCD_nm = dtmrow_dm.Item("NM").ToString
+        If drw Is Nothing Then Exit Function
+        strCD_nm = drw.Item("NM").ToString
 
         Return strCD_nm
     End Function
