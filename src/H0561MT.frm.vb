@@ -2,8 +2,8 @@ Partial Public Class mFrmH0561MT
 	Inherits System.Windows.Forms.Form
 
 	''' <summary>
-	''' Lays out the search form from gudt項目Data. Element cst_No0 supplies the screen title, and
-	''' elements cst_No1 to gintMax項目 each drive one field row. Controls are only ever made visible
+	''' Lays out the search form from gudt項目Data. Element C_タイトル supplies the screen title, and
+	''' elements C_店舗 to gintMax項目 each drive one field row. Controls are only ever made visible
 	''' here, never hidden. A row whose mintFlag is not 1, or a To side whose mintToTxtFlag is not
 	''' 1, keeps whatever visibility it already had.
 	''' </summary>
@@ -12,10 +12,10 @@ Partial Public Class mFrmH0561MT
 		Dim intClass項目No As Integer
 
 		'===名称セット処理
-		gHeaderTitle = RTrim(gudt項目Data(cst_No0).mstrMemo1)
+		gHeaderTitle = RTrim(gudt項目Data(C_タイトル).mstrMemo1)
 
 		'===各テキストボックスの名称とフラグ取得
-		For intClass項目No = cst_No1 To gintMax項目
+		For intClass項目No = C_店舗 To gintMax項目
 
 			With gudt項目Data(intClass項目No)
 
@@ -24,7 +24,7 @@ Partial Public Class mFrmH0561MT
 					' Each Case below repeats this pattern with its own controls. A change to
 					' offsets, tab numbering or visibility rules has to be made in every one of
 					' them.
-					Case cst_No1
+					Case C_店舗
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl店舗.Text = .mstrName
 							' From and To share one mintIndex and take consecutive tab positions.
@@ -88,7 +88,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No2
+					Case C_部門
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl部門.Text = .mstrName
 							txt部門F.TabIndex = (.mintIndex * 2) - 1
@@ -129,7 +129,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No3
+					Case C_仕入
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl仕入.Text = .mstrName
 							txt仕入F.TabIndex = (.mintIndex * 2) - 1
@@ -170,7 +170,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No4
+					Case C_メーカー
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblメーカ.Text = .mstrName
 							txtメーカF.TabIndex = (.mintIndex * 2) - 1
@@ -211,7 +211,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No5
+					Case C_クラス
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblクラス.Text = .mstrName
 							txtクラスF.TabIndex = (.mintIndex * 2) - 1
@@ -254,7 +254,7 @@ Partial Public Class mFrmH0561MT
 
 					' This row has no combo boxes and no labels under the boxes. Only the name
 					' label, "から" and box offsets apply.
-					Case cst_No6
+					Case C_レポート
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblレポート.Text = .mstrName
 							txtレポートF.TabIndex = (.mintIndex * 2) - 1
@@ -282,7 +282,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 					' This row has labels under the boxes but no combo boxes.
-					Case cst_No7
+					Case C_商品
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl商品.Text = .mstrName
 							txt商品F.TabIndex = (.mintIndex * 2) - 1
@@ -317,7 +317,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No8
+					Case C_担当者
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl担当者.Text = .mstrName
 							txt担当者F.TabIndex = (.mintIndex * 2) - 1
@@ -360,7 +360,7 @@ Partial Public Class mFrmH0561MT
 
 					' This row has no combo boxes and no labels under the boxes. Only the name
 					' label, "から" and box offsets apply.
-					Case cst_No9
+					Case C_棚番号
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl棚番号.Text = .mstrName
 							txt棚番号F.TabIndex = (.mintIndex * 2) - 1
@@ -388,7 +388,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 					' This row has combo boxes but no labels under the boxes.
-					Case cst_No10
+					Case C_登録日付
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl登録日付.Text = .mstrName
 							txt登録日付F.TabIndex = (.mintIndex * 2) - 1
@@ -423,7 +423,7 @@ Partial Public Class mFrmH0561MT
 
 
 					' This row has combo boxes but no labels under the boxes.
-					Case cst_No11
+					Case C_最終売上
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl最終売上.Text = .mstrName
 							txt最終売上F.TabIndex = (.mintIndex * 2) - 1
@@ -456,7 +456,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No12
+					Case C_品番
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl品番.Text = .mstrName
 							txt品番F.TabIndex = (.mintIndex * 2) - 1
@@ -497,7 +497,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No13
+					Case C_カラー
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblカラー.Text = .mstrName
 							txtカラーF.TabIndex = (.mintIndex * 2) - 1
@@ -538,7 +538,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No14
+					Case C_サイズ
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblサイズ.Text = .mstrName
 							txtサイズF.TabIndex = (.mintIndex * 2) - 1
@@ -582,7 +582,7 @@ Partial Public Class mFrmH0561MT
 					' This row has a single box with no To side. Only the odd tab position
 					' mintIndex * 2 - 1 is taken, the even one is left free, and mintToTxtFlag is
 					' not read.
-					Case cst_No15
+					Case C_メーカー名称
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblメーカー名称.Text = .mstrName
 							txtメーカー名称.TabIndex = (.mintIndex * 2) - 1
@@ -599,7 +599,7 @@ Partial Public Class mFrmH0561MT
 
 					' This row has no combo boxes and no labels under the boxes. Only the name
 					' label, "から" and box offsets apply.
-					Case cst_No16
+					Case C_速報在庫
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl速報在庫.Text = .mstrName
 							txt速報在庫F.TabIndex = (.mintIndex * 2) - 1
@@ -626,7 +626,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No17
+					Case C_季節
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl季節.Text = .mstrName
 							txt季節F.TabIndex = (.mintIndex * 2) - 1
@@ -669,7 +669,7 @@ Partial Public Class mFrmH0561MT
 
 					' This row has no combo boxes and no labels under the boxes. Only the name
 					' label, "から" and box offsets apply.
-					Case cst_No18
+					Case C_カラー名称
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblカラー名称.Text = .mstrName
 							txtカラー名称F.TabIndex = (.mintIndex * 2) - 1
@@ -698,7 +698,7 @@ Partial Public Class mFrmH0561MT
 
 					' This row has no combo boxes and no labels under the boxes. Only the name
 					' label, "から" and box offsets apply.
-					Case cst_No19
+					Case C_サイズ名称
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lblサイズ名称.Text = .mstrName
 							txtサイズ名称F.TabIndex = (.mintIndex * 2) - 1
@@ -725,7 +725,7 @@ Partial Public Class mFrmH0561MT
 							End If
 						End If
 
-					Case cst_No20
+					Case C_免税区分
 						If gudt項目Data(intClass項目No).mintFlag = 1 Then
 							lbl免税区分.Text = .mstrName
 							txt免税区分F.TabIndex = (.mintIndex * 2) - 1
@@ -770,20 +770,20 @@ Partial Public Class mFrmH0561MT
 		Next
 
 		'チェックボックスの項目設定
-		With gudtチェックボックス項目Data(cst_No1)
+		With gudtチェックボックス項目Data(C_チェック1)
 			If .mintFlag = 1 Then
 
 			End If
 		End With
 
-		With gudtチェックボックス項目Data(cst_No2)
+		With gudtチェックボックス項目Data(C_チェック2)
 			If .mintFlag = 1 Then
 
 			End If
 		End With
 
 		'ラジオボックス
-		With gudtラジオボックス項目Data(cst_No1)
+		With gudtラジオボックス項目Data(C_ラジオ1)
 			If .mintFlag = 1 Then
 				' Enabling as well as showing means the group accepts a choice even if it was left
 				' disabled beforehand.
@@ -815,12 +815,12 @@ Partial Public Class mFrmH0561MT
 		End With
 		' The group box bounds are applied whether or not mintFlag is 1. Its location and size
 		' fields must therefore hold usable values even when the option group is not shown.
-		gbx対象範囲.SetBounds(gudtラジオボックス項目Data(cst_No1).mintLocationX, _
-						   gudtラジオボックス項目Data(cst_No1).mintLocationY, _
-						   gudtラジオボックス項目Data(cst_No1).mintSizeWidth, _
-						   gudtラジオボックス項目Data(cst_No1).mintSizeHeight)
+		gbx対象範囲.SetBounds(gudtラジオボックス項目Data(C_ラジオ1).mintLocationX, _
+						   gudtラジオボックス項目Data(C_ラジオ1).mintLocationY, _
+						   gudtラジオボックス項目Data(C_ラジオ1).mintSizeWidth, _
+						   gudtラジオボックス項目Data(C_ラジオ1).mintSizeHeight)
 
-		With gudtラジオボックス項目Data(cst_No2)
+		With gudtラジオボックス項目Data(C_ラジオ2)
 			If .mintFlag = 1 Then
 
 			End If
@@ -829,7 +829,7 @@ Partial Public Class mFrmH0561MT
 		' The third option entry is read only when the array holds exactly four elements, indexes
 		' 0 to 3. At any other length this block is skipped.
 		If gudtラジオボックス項目Data.Length = 4 Then
-			With gudtラジオボックス項目Data(cst_No3)
+			With gudtラジオボックス項目Data(C_ラジオ3)
 				If .mintFlag = 1 Then
 
 				End If

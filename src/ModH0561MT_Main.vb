@@ -87,28 +87,6 @@ Module ModH0561MT_Main
     ''' 91 lies outside the 1 to 20 item range.
     ''' </summary>
     Public Const C_担当者変更 As Integer = 91
-    '画面項目番号(gudt項目Data、チェックボックス、ラジオボックスの添字)
-    Public Const cst_No0 As Integer = 0
-    Public Const cst_No1 As Integer = 1
-    Public Const cst_No2 As Integer = 2
-    Public Const cst_No3 As Integer = 3
-    Public Const cst_No4 As Integer = 4
-    Public Const cst_No5 As Integer = 5
-    Public Const cst_No6 As Integer = 6
-    Public Const cst_No7 As Integer = 7
-    Public Const cst_No8 As Integer = 8
-    Public Const cst_No9 As Integer = 9
-    Public Const cst_No10 As Integer = 10
-    Public Const cst_No11 As Integer = 11
-    Public Const cst_No12 As Integer = 12
-    Public Const cst_No13 As Integer = 13
-    Public Const cst_No14 As Integer = 14
-    Public Const cst_No15 As Integer = 15
-    Public Const cst_No16 As Integer = 16
-    Public Const cst_No17 As Integer = 17
-    Public Const cst_No18 As Integer = 18
-    Public Const cst_No19 As Integer = 19
-    Public Const cst_No20 As Integer = 20
 
     '検索処理区分(gint処理)
     Public Enum gc処理

@@ -28,7 +28,7 @@ Partial Public Class mFrmH0561MT
 
         ' Every setting for the supplier range is read from entry 3 of gudt項目Data; all supplier
         ' handlers must use that same index.
-        If Not gudt項目Data(3).mintFlag = 1 Then Exit Function    '使用しない項目？
+        If Not gudt項目Data(C_仕入).mintFlag = 1 Then Exit Function    '使用しない項目？
 
         Key(0) = intCd
 
@@ -65,7 +65,7 @@ Partial Public Class mFrmH0561MT
             If Me.txt仕入F.Text = vbNullString Then
                 ' An empty box gets the configured initial value before the name lookup, so the
                 ' CInt below never sees an empty string.
-                Me.txt仕入F.Text = gudt項目Data(3).mlngInitFrom
+                Me.txt仕入F.Text = gudt項目Data(C_仕入).mlngInitFrom
                 gblnERR_On = True
             End If
 
@@ -111,7 +111,7 @@ Partial Public Class mFrmH0561MT
             Dim intSiire As Integer
 
             If Me.txt仕入T.Text = vbNullString Then
-                Me.txt仕入T.Text = gudt項目Data(3).mlngInitTo
+                Me.txt仕入T.Text = gudt項目Data(C_仕入).mlngInitTo
                 Me.txt仕入T.Focus()
                 gblnERR_On = True
             End If
@@ -149,7 +149,7 @@ Partial Public Class mFrmH0561MT
     Private Sub txt仕入F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt仕入F.KeyDown
         'From-Too連動処理
         'To側に入力して複写があるかチェック
-        If gudt項目Data(3).mintCopyFlag = 1 Then
+        If gudt項目Data(C_仕入).mintCopyFlag = 1 Then
             ' Only Enter arms the copy; leaving with Tab or the mouse leaves gblnFromTo False and
             ' nothing is copied.
             If e.KeyCode = Keys.Enter Then
@@ -170,7 +170,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub lbl仕入_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl仕入.MouseClick
         ' Clicking the label runs subタグ処理 only when mintToTxtFlag is not 1.
-        If gudt項目Data(3).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
         Else
             Me.ActiveControl = txt仕入F
             Call subタグ処理()
@@ -182,7 +182,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo仕入F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入F.DropDown
         '表示位置の設定
-        cbo仕入F.SetBounds(gudt項目Data(3).mintPosX + 120, gudt項目Data(3).mintPosY, 146, 20)
+        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + 120, gudt項目Data(C_仕入).mintPosY, 146, 20)
         ' The From list opens 146 pixels wide at X + 120 and shows at most 10 rows before it
         ' scrolls.
         cbo仕入F.MaxDropDownItems = 10
@@ -196,7 +196,7 @@ Partial Public Class mFrmH0561MT
         ' Collapsed, the combo is a 20-pixel button whose right edge (245 + 20 = 265) sits one
         ' pixel short of the open list's right edge (120 + 146 = 266), so the list seems to unfold
         ' from the button.
-        cbo仕入F.SetBounds(gudt項目Data(3).mintPosX + 245, gudt項目Data(3).mintPosY, 20, 20)
+        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + 245, gudt項目Data(C_仕入).mintPosY, 20, 20)
         cbo仕入F.Refresh()
         ' Closing the From list always moves the cursor to the To box, whether or not an item was
         ' picked.
@@ -208,7 +208,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo仕入T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入T.DropDown
         '表示位置の設定
-        cbo仕入T.SetBounds(gudt項目Data(3).mintPosX + 288, gudt項目Data(3).mintPosY, 146, 20)
+        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + 288, gudt項目Data(C_仕入).mintPosY, 146, 20)
         ' The To list opens at X + 288, so its right edge is at 288 + 146 = 434.
         cbo仕入T.MaxDropDownItems = 10
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo仕入T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入T.DropDownClosed
         ' Collapsed at X + 413 with width 20 the button ends at 433, one pixel short of the open
         ' To list's end at 434.
-        cbo仕入T.SetBounds(gudt項目Data(3).mintPosX + 413, gudt項目Data(3).mintPosY, 20, 20)
+        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + 413, gudt項目Data(C_仕入).mintPosY, 20, 20)
         cbo仕入T.Refresh()
         ' Focus is put on the To box first so that SelectNextControl starts from it and moves on
         ' to the next control in tab order, wrapping to the first one at the end.
@@ -240,7 +240,7 @@ Partial Public Class mFrmH0561MT
         lbl仕入F.Text = fncSiire_Nm_Get(CInt(drWk.Item("CD")))
 
         '複写処理
-        If gudt項目Data(3).mintCopyFlag = 1 Then
+        If gudt項目Data(C_仕入).mintCopyFlag = 1 Then
             txt仕入T.Text = txt仕入F.Text
             lbl仕入T.Text = lbl仕入F.Text
         End If
@@ -306,7 +306,7 @@ Partial Public Class mFrmH0561MT
             If Me.txt品番F.Text = vbNullString Then
                 ' Part number settings come from entry 12 of gudt項目Data; the From default is read
                 ' from the string field.
-                Me.txt品番F.Text = gudt項目Data(12).mstrInitFrom
+                Me.txt品番F.Text = gudt項目Data(C_品番).mstrInitFrom
                 gblnERR_On = True
             End If
 
@@ -358,7 +358,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel Or Me.txt品番T.NnsErrValue Then
         Else
             If Me.txt品番T.Text = vbNullString Then
-                Me.txt品番T.Text = gudt項目Data(12).mstrInitTo
+                Me.txt品番T.Text = gudt項目Data(C_品番).mstrInitTo
                 Me.txt品番T.Focus()
                 gblnERR_On = True
             End If
@@ -396,7 +396,7 @@ Partial Public Class mFrmH0561MT
     Private Sub txt品番F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt品番F.KeyDown
         'From-Too連動処理
         'To側に入力して複写があるかチェック
-        If gudt項目Data(12).mintCopyFlag = 1 Then
+        If gudt項目Data(C_品番).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt品番F.Text = vbNullString Then
                 Else
@@ -412,7 +412,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub lbl品番_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl品番.MouseClick
-        If gudt項目Data(12).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_品番).mintToTxtFlag = 1 Then
         Else
             Me.ActiveControl = txt品番F
             Call subタグ処理()
@@ -435,7 +435,7 @@ Partial Public Class mFrmH0561MT
 
 
             '表示位置の設定
-            Me.cbo品番F.SetBounds(gudt項目Data(12).mintPosX + 120, gudt項目Data(12).mintPosY, 146, 20)
+            Me.cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + 120, gudt項目Data(C_品番).mintPosY, 146, 20)
             Me.cbo品番F.MaxDropDownItems = 10
         Else
             subGetHinbanNM_GET(0)
@@ -449,7 +449,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo品番F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番F.DropDownClosed
-        cbo品番F.SetBounds(gudt項目Data(12).mintPosX + 245, gudt項目Data(12).mintPosY, 20, 20)
+        cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + 245, gudt項目Data(C_品番).mintPosY, 20, 20)
         cbo品番F.Refresh()
         txt品番T.Focus()
     End Sub
@@ -468,7 +468,7 @@ Partial Public Class mFrmH0561MT
 
 
             '表示位置の設定
-            Me.cbo品番T.SetBounds(gudt項目Data(12).mintPosX + 288, gudt項目Data(12).mintPosY, 146, 20)
+            Me.cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + 288, gudt項目Data(C_品番).mintPosY, 146, 20)
             Me.cbo品番T.MaxDropDownItems = 10
         Else
             subGetHinbanNM_GET(0)
@@ -479,7 +479,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo品番T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番T.DropDownClosed
-        cbo品番T.SetBounds(gudt項目Data(12).mintPosX + 413, gudt項目Data(12).mintPosY, 20, 20)
+        cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + 413, gudt項目Data(C_品番).mintPosY, 20, 20)
         cbo品番T.Refresh()
         txt品番T.Focus()
         '次のコントロールをアクティブにする。
@@ -500,7 +500,7 @@ Partial Public Class mFrmH0561MT
         lbl品番F.Text = CStr(drWk.Item("NM"))
 
         '複写処理
-        If gudt項目Data(12).mintCopyFlag = 1 Then
+        If gudt項目Data(C_品番).mintCopyFlag = 1 Then
             txt品番T.Text = txt品番F.Text
             lbl品番T.Text = lbl品番F.Text
         End If
@@ -551,7 +551,7 @@ Partial Public Class mFrmH0561MT
         Else
             If Me.txt商品F.Text = vbNullString Then
                 ' Product settings come from entry 7 of gudt項目Data.
-                Me.txt商品F.Text = gudt項目Data(7).mlngInitFrom
+                Me.txt商品F.Text = gudt項目Data(C_商品).mlngInitFrom
                 gblnERR_On = True
             End If
 
@@ -586,7 +586,7 @@ Partial Public Class mFrmH0561MT
         Else
 
             If Me.txt商品T.Text = vbNullString Then
-                Me.txt商品T.Text = gudt項目Data(7).mlngInitTo
+                Me.txt商品T.Text = gudt項目Data(C_商品).mlngInitTo
                 Me.txt商品T.Focus()
                 gblnERR_On = True
             End If
@@ -622,7 +622,7 @@ Partial Public Class mFrmH0561MT
     Private Sub txt商品F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt商品F.KeyDown
         'From-Too連動処理
         'To側に入力して複写があるかチェック
-        If gudt項目Data(7).mintCopyFlag = 1 Then
+        If gudt項目Data(C_商品).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt商品F.Text = vbNullString Then
                 Else
@@ -643,7 +643,7 @@ Partial Public Class mFrmH0561MT
 
         ' Store settings come from entry 1 of gudt項目Data; the name is Nothing when that item is
         ' not in use or the code has no row.
-        If Not gudt項目Data(1).mintFlag = 1 Then Exit Function    '使用しない項目？
+        If Not gudt項目Data(C_店舗).mintFlag = 1 Then Exit Function    '使用しない項目？
 
         Key(0) = intCd
 
@@ -676,7 +676,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel Or Me.txt店舗F.NnsErrValue Then
         Else
             If Me.txt店舗F.Text = vbNullString Then
-                Me.txt店舗F.Text = gudt項目Data(1).mlngInitFrom
+                Me.txt店舗F.Text = gudt項目Data(C_店舗).mlngInitFrom
                 gblnERR_On = True
             End If
 
@@ -715,7 +715,7 @@ Partial Public Class mFrmH0561MT
             Dim intTenpo As Integer
 
             If Me.txt店舗T.Text = vbNullString Then
-                Me.txt店舗T.Text = gudt項目Data(1).mlngInitTo
+                Me.txt店舗T.Text = gudt項目Data(C_店舗).mlngInitTo
                 Me.txt店舗T.Focus()
                 gblnERR_On = True
             End If
@@ -749,7 +749,7 @@ Partial Public Class mFrmH0561MT
     Private Sub txt店舗F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt店舗F.KeyDown
         'From-Too連動処理
         'To側に入力して複写があるかチェック
-        If gudt項目Data(1).mintCopyFlag = 1 Then
+        If gudt項目Data(C_店舗).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt店舗F.Text = vbNullString Then
                 Else
@@ -765,7 +765,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub lbl店舗_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl店舗.MouseClick
-        If gudt項目Data(1).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
         Else
             Me.ActiveControl = txt店舗F
             Call subタグ処理()
@@ -777,7 +777,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗F.DropDown
         '表示位置の設定
-        cbo店舗F.SetBounds(gudt項目Data(1).mintPosX + 120, gudt項目Data(1).mintPosY, 146, 20)
+        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + 120, gudt項目Data(C_店舗).mintPosY, 146, 20)
         cbo店舗F.MaxDropDownItems = 10
 
     End Sub
@@ -786,7 +786,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗F.DropDownClosed
-        cbo店舗F.SetBounds(gudt項目Data(1).mintPosX + 245, gudt項目Data(1).mintPosY, 20, 20)
+        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + 245, gudt項目Data(C_店舗).mintPosY, 20, 20)
         cbo店舗F.Refresh()
         txt店舗T.Focus()
     End Sub
@@ -796,7 +796,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗T.DropDown
         '表示位置の設定
-        cbo店舗T.SetBounds(gudt項目Data(1).mintPosX + 288, gudt項目Data(1).mintPosY, 146, 20)
+        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + 288, gudt項目Data(C_店舗).mintPosY, 146, 20)
         cbo店舗T.MaxDropDownItems = 10
     End Sub
     '------------------------------------------------------------------------------------
@@ -804,7 +804,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗T.DropDownClosed
-        cbo店舗T.SetBounds(gudt項目Data(1).mintPosX + 413, gudt項目Data(1).mintPosY, 20, 20)
+        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + 413, gudt項目Data(C_店舗).mintPosY, 20, 20)
         cbo店舗T.Refresh()
         txt店舗T.Focus()
         '次のコントロールをアクティブにする。
@@ -822,7 +822,7 @@ Partial Public Class mFrmH0561MT
         lbl店舗F.Text = fncTenpo_Nm_Get(CInt(drWk.Item("CD")))
 
         '複写処理
-        If gudt項目Data(1).mintCopyFlag = 1 Then
+        If gudt項目Data(C_店舗).mintCopyFlag = 1 Then
             ' Only the From pick copies; a To pick never writes back to the From side.
             txt店舗T.Text = txt店舗F.Text
             lbl店舗T.Text = lbl店舗F.Text
@@ -851,7 +851,7 @@ Partial Public Class mFrmH0561MT
 
         ' This lookup depends on entry 8 of gudt項目Data and needs a one-column primary key on
         ' gdtbTanto.
-        If Not gudt項目Data(8).mintFlag = 1 Then Exit Function    '使用しない項目？
+        If Not gudt項目Data(C_担当者).mintFlag = 1 Then Exit Function    '使用しない項目？
 
         Key(0) = intCd
 

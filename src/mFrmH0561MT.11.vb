@@ -13,7 +13,7 @@ Partial Public Class mFrmH0561MT
             If txt担当者F.Text = vbNullString Then
                 ' An empty From box gets the configured lower bound for item 8. gblnERR_On is set
                 ' True even though a value was supplied.
-                txt担当者F.Text = CStr(gudt項目Data(8).mlngInitFrom)
+                txt担当者F.Text = CStr(gudt項目Data(C_担当者).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -44,7 +44,7 @@ Partial Public Class mFrmH0561MT
             If txt担当者T.Text = vbNullString Then
                 ' An empty To box gets the configured upper bound. gblnERR_On is set True even
                 ' though a value was supplied.
-                txt担当者T.Text = CStr(gudt項目Data(8).mlngInitTo)
+                txt担当者T.Text = CStr(gudt項目Data(C_担当者).mlngInitTo)
                 txt担当者T.Focus()
                 gblnERR_On = True
             End If
@@ -72,7 +72,7 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub txt担当者F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt担当者F.KeyDown
-        With gudt項目Data(8)
+        With gudt項目Data(C_担当者)
             ' The copy to the To side needs copy flag 1, the Enter key, and a non-empty From value
             ' that Val does not read as 0.
             If .mintCopyFlag <> 1 Then Exit Sub
@@ -85,19 +85,19 @@ Partial Public Class mFrmH0561MT
 
     Private Sub lbl担当者_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl担当者.MouseClick
         ' A label click opens item handling only when the To-text flag is not 1.
-        If gudt項目Data(8).mintToTxtFlag <> 1 Then Me.ActiveControl = txt担当者F : subタグ処理()
+        If gudt項目Data(C_担当者).mintToTxtFlag <> 1 Then Me.ActiveControl = txt担当者F : subタグ処理()
     End Sub
 
     Private Sub cbo担当者F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者F.DropDown
         ' While open, the combo is widened to 146 to show names. On close it shrinks to a 20-wide
         ' arrow at +245. Example: with mintPosX 100 it opens at 220..366 and closes to 345..365,
         ' so its right edge barely moves.
-        Me.cbo担当者F.SetBounds(gudt項目Data(8).mintPosX + 120, gudt項目Data(8).mintPosY, 146, 20)
+        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + 120, gudt項目Data(C_担当者).mintPosY, 146, 20)
         Me.cbo担当者F.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当者F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者F.DropDownClosed
-        Me.cbo担当者F.SetBounds(gudt項目Data(8).mintPosX + 120 + 125, gudt項目Data(8).mintPosY, 20, 20)
+        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + 120 + 125, gudt項目Data(C_担当者).mintPosY, 20, 20)
         Me.cbo担当者F.Refresh()
         ' After a From pick, focus moves on to the To text box.
         Me.txt担当者T.Focus()
@@ -106,12 +106,12 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo担当者T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者T.DropDown
         ' The To combo follows the same pattern at +288 open and +413 closed. Example: with
         ' mintPosX 100 that is 388..534 open and 513..533 closed.
-        Me.cbo担当者T.SetBounds(gudt項目Data(8).mintPosX + 288, gudt項目Data(8).mintPosY, 146, 20)
+        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + 288, gudt項目Data(C_担当者).mintPosY, 146, 20)
         Me.cbo担当者T.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当者T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者T.DropDownClosed
-        Me.cbo担当者T.SetBounds(gudt項目Data(8).mintPosX + 120 + 125 + 168, gudt項目Data(8).mintPosY, 20, 20)
+        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + 120 + 125 + 168, gudt項目Data(C_担当者).mintPosY, 20, 20)
         Me.cbo担当者T.Refresh()
         Me.txt担当者T.Focus()
         ' After a To pick, focus moves to the control following the To text box.
@@ -128,7 +128,7 @@ Partial Public Class mFrmH0561MT
         Me.txt担当者F.Text = Format(CInt(drwTanto("CD")), "####0")
         lbl担当者F.Text = fncTanto_Nm_Get(CInt(drwTanto("CD")))
 
-        With gudt項目Data(8)
+        With gudt項目Data(C_担当者)
             ' With copy flag 1, a From pick also fills the To side, giving a single-code range.
             If .mintCopyFlag = 1 Then
                 txt担当者T.Text = txt担当者F.Text
@@ -224,7 +224,7 @@ Chk_Cancel:
         Dim objkey(0) As Object
 
         '項目名称を取得
-        If gudt項目Data(2).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
 
             objkey(0) = intCd
 
@@ -250,7 +250,7 @@ Chk_Cancel:
 
         If Not (gblnChk_Cancel Or txt部門F.NnsErrValue) Then
             If txt部門F.Text = vbNullString Then
-                txt部門F.Text = CStr(gudt項目Data(2).mlngInitFrom)
+                txt部門F.Text = CStr(gudt項目Data(C_部門).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -279,7 +279,7 @@ Chk_Cancel:
 
         If Not (gblnChk_Cancel Or txt部門T.NnsErrValue) Then
             If txt部門T.Text = vbNullString Then
-                txt部門T.Text = CStr(gudt項目Data(2).mlngInitTo)
+                txt部門T.Text = CStr(gudt項目Data(C_部門).mlngInitTo)
                 txt部門T.Focus()
                 gblnERR_On = True
             End If
@@ -305,7 +305,7 @@ Chk_Cancel:
     End Sub
 
     Private Sub txt部門F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt部門F.KeyDown
-        With gudt項目Data(2)
+        With gudt項目Data(C_部門)
             If .mintCopyFlag <> 1 Then Exit Sub
             If e.KeyCode <> Windows.Forms.Keys.Enter Then Exit Sub
             If txt部門F.Text = vbNullString Then Exit Sub
@@ -315,27 +315,27 @@ Chk_Cancel:
     End Sub
 
     Private Sub lbl部門_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl部門.MouseClick
-        If gudt項目Data(2).mintToTxtFlag <> 1 Then Me.ActiveControl = txt部門F : subタグ処理()
+        If gudt項目Data(C_部門).mintToTxtFlag <> 1 Then Me.ActiveControl = txt部門F : subタグ処理()
     End Sub
 
     Private Sub cbo部門F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.DropDown
-        Me.cbo部門F.SetBounds(gudt項目Data(2).mintPosX + 120, gudt項目Data(2).mintPosY, 146, 20)
+        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + 120, gudt項目Data(C_部門).mintPosY, 146, 20)
         Me.cbo部門F.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo部門F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.DropDownClosed
-        Me.cbo部門F.SetBounds(gudt項目Data(2).mintPosX + 120 + 125, gudt項目Data(2).mintPosY, 20, 20)
+        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + 120 + 125, gudt項目Data(C_部門).mintPosY, 20, 20)
         Me.cbo部門F.Refresh()
         Me.txt部門T.Focus()
     End Sub
 
     Private Sub cbo部門T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門T.DropDown
-        Me.cbo部門T.SetBounds(gudt項目Data(2).mintPosX + 288, gudt項目Data(2).mintPosY, 146, 20)
+        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + 288, gudt項目Data(C_部門).mintPosY, 146, 20)
         Me.cbo部門T.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo部門T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門T.DropDownClosed
-        Me.cbo部門T.SetBounds(gudt項目Data(2).mintPosX + 120 + 125 + 168, gudt項目Data(2).mintPosY, 20, 20)
+        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + 120 + 125 + 168, gudt項目Data(C_部門).mintPosY, 20, 20)
         Me.cbo部門T.Refresh()
         Me.txt部門T.Focus()
         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
@@ -348,7 +348,7 @@ Chk_Cancel:
         Me.txt部門F.Text = Format(CInt(drwBumon("CD")), "####0")
         lbl部門F.Text = fncBumon_Nm_Get(CInt(drwBumon("CD")))
 
-        With gudt項目Data(2)
+        With gudt項目Data(C_部門)
             If .mintCopyFlag = 1 Then
                 txt部門T.Text = txt部門F.Text
                 lbl部門T.Text = lbl部門F.Text
@@ -411,8 +411,8 @@ Chk_Cancel:
 
             Select Case intTag
                 Case 19
-                    .Top = gudt項目Data(10).mintPosY + 21
-                    .Left = gudt項目Data(10).mintPosX + 120 + 125
+                    .Top = gudt項目Data(C_登録日付).mintPosY + 21
+                    .Left = gudt項目Data(C_登録日付).mintPosX + 120 + 125
                     ' Slashes are removed and the 8 digits are reformatted with "0000/00/00" to
                     ' rebuild a yyyy/MM/dd string. If that is not a date, the calendar starts at
                     ' gintSTART_Date.
@@ -425,8 +425,8 @@ Chk_Cancel:
                     Ctext = Me.txt登録日付F
 
                 Case 20
-                    .Top = gudt項目Data(10).mintPosY + 21
-                    .Left = gudt項目Data(10).mintPosX + 120 + 125 + 168
+                    .Top = gudt項目Data(C_登録日付).mintPosY + 21
+                    .Left = gudt項目Data(C_登録日付).mintPosX + 120 + 125 + 168
                     If IsDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
                     Else
@@ -436,8 +436,8 @@ Chk_Cancel:
                     Ctext = Me.txt登録日付T
 
                 Case 21
-                    .Top = gudt項目Data(11).mintPosY + 21
-                    .Left = gudt項目Data(11).mintPosX + 120 + 125
+                    .Top = gudt項目Data(C_最終売上).mintPosY + 21
+                    .Left = gudt項目Data(C_最終売上).mintPosX + 120 + 125
                     If IsDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
                     Else
@@ -447,8 +447,8 @@ Chk_Cancel:
                     Ctext = Me.txt最終売上F
 
                 Case 22
-                    .Top = gudt項目Data(11).mintPosY + 21
-                    .Left = gudt項目Data(11).mintPosX + 120 + 125 + 168
+                    .Top = gudt項目Data(C_最終売上).mintPosY + 21
+                    .Left = gudt項目Data(C_最終売上).mintPosX + 120 + 125 + 168
                     If IsDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
                     Else

@@ -170,7 +170,7 @@ Partial Public Class mFrmH0561MT
             ' 40, the top of gcntTextBox(40). Index 0 is unused.
             intCntNo = ((intLoopCnt) * 2) - 1
             Select Case intLoopCnt
-                Case 15     'メーカー名称(品名表示用)
+                Case C_メーカー名称     'メーカー名称(品名表示用)
                     ' In VB, comparing a string to Nothing with = is also true for an empty
                     ' string. Only the From box is filled for this item.
                     If mXml画面定義.Xmlメーカー名称 = Nothing Then
@@ -178,10 +178,10 @@ Partial Public Class mFrmH0561MT
                         gcntTextBox(intCntNo).Text = gudt項目Data(intLoopCnt).mstrInitFrom.Trim
                     End If
                 ' These items take their string initial values, not the numeric ones.
-                Case 12, 19, 18  '品番,色名,サイズ名(TextBox側に文字列をセット
+                Case C_品番, C_サイズ名称, C_カラー名称  '品番,色名,サイズ名(TextBox側に文字列をセット
                     gcntTextBox(intCntNo).Text = gudt項目Data(intLoopCnt).mstrInitFrom.Trim
                     gcntTextBox(intCntNo + 1).Text = gudt項目Data(intLoopCnt).mstrInitTo.Trim
-                Case 10, 11     '日付の項目なので"0000/00/00"の形式で表示
+                Case C_登録日付, C_最終売上     '日付の項目なので"0000/00/00"の形式で表示
                     ' Formats an eight-digit number with slashes: 12345678 shows as "1234/56/78",
                     ' and 0 shows as "0000/00/00".
                     gcntTextBox(intCntNo).Text = Format(gudt項目Data(intLoopCnt).mlngInitFrom, "0000/00/00")

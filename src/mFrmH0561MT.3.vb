@@ -259,7 +259,7 @@ Partial Public Class mFrmH0561MT
         'ファンクションキー表示
         Call CntFP.mcntFP_Init()
 
-        CntHP.mcntHP_NAME(0) = gudt項目Data(0).mstrMemo1.Trim
+        CntHP.mcntHP_NAME(0) = gudt項目Data(C_タイトル).mstrMemo1.Trim
         CntHP.mcntHP_NAME(1) = gstrPGMID
         CntHP.mcntHP_NAME(2) = gstrVER
         CntHP.mcntHP_NAME(3) = "店舗番号:"

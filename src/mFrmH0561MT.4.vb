@@ -250,121 +250,121 @@ Partial Public Class mFrmH0561MT
 
 
         ' Item 0 is the heading row. Its mintHome is set before the title definition is converted.
-        gudt項目Data(0).mintHome = 14 '見出し行（常に見出し行）
+        gudt項目Data(C_タイトル).mintHome = 14 '見出し行（常に見出し行）
 
         strData = Split(mXml画面定義.Xmlタイトル, ",")
-        sub各項目定義変換処理(strData, 0)
+        sub各項目定義変換処理(strData, C_タイトル)
 
         strData = Split(mXml画面定義.Xml店舗, ",")
-        sub各項目定義変換処理(strData, 1)
+        sub各項目定義変換処理(strData, C_店舗)
 
         strData = Split(mXml画面定義.Xml部門, ",")
-        sub各項目定義変換処理(strData, 2)
+        sub各項目定義変換処理(strData, C_部門)
 
         strData = Split(mXml画面定義.Xml仕入, ",")
-        sub各項目定義変換処理(strData, 3)
+        sub各項目定義変換処理(strData, C_仕入)
 
         strData = Split(mXml画面定義.Xmlメーカー, ",")
-        sub各項目定義変換処理(strData, 4)
+        sub各項目定義変換処理(strData, C_メーカー)
 
         strData = Split(mXml画面定義.Xmlクラス, ",")
-        sub各項目定義変換処理(strData, 5)
+        sub各項目定義変換処理(strData, C_クラス)
 
         strData = Split(mXml画面定義.Xmlレポート, ",")
-        sub各項目定義変換処理(strData, 6)
+        sub各項目定義変換処理(strData, C_レポート)
 
         strData = Split(mXml画面定義.Xml商品, ",")
-        sub各項目定義変換処理(strData, 7)
+        sub各項目定義変換処理(strData, C_商品)
 
         strData = Split(mXml画面定義.Xml担当者, ",")
-        sub各項目定義変換処理(strData, 8)
+        sub各項目定義変換処理(strData, C_担当者)
 
         strData = Split(mXml画面定義.Xml棚番号, ",")
-        sub各項目定義変換処理(strData, 9)
+        sub各項目定義変換処理(strData, C_棚番号)
 
 
         strData = Split(mXml画面定義.Xml登録日付, ",")
-        sub各項目定義変換処理(strData, 10)
+        sub各項目定義変換処理(strData, C_登録日付)
 
         strData = Split(mXml画面定義.Xml最終売上, ",")
-        sub各項目定義変換処理(strData, 11)
+        sub各項目定義変換処理(strData, C_最終売上)
 
         strData = Split(mXml画面定義.Xml品番, ",")
-        sub各項目定義変換処理(strData, 12)
+        sub各項目定義変換処理(strData, C_品番)
 
         strData = Split(mXml画面定義.Xmlカラー, ",")
-        sub各項目定義変換処理(strData, 13)
+        sub各項目定義変換処理(strData, C_カラー)
 
         strData = Split(mXml画面定義.Xmlサイズ, ",")
-        sub各項目定義変換処理(strData, 14)
+        sub各項目定義変換処理(strData, C_サイズ)
 
         ' In Visual Basic, a String compared with Nothing is also equal when it is "". An element
         ' that is missing or empty in an older XML file leaves entries 15 to 19 unconverted.
         If mXml画面定義.Xmlメーカー名称 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xmlメーカー名称, ",")
-            sub各項目定義変換処理(strData, 15)
+            sub各項目定義変換処理(strData, C_メーカー名称)
         End If
 
         If mXml画面定義.Xml速報在庫 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xml速報在庫, ",")
-            sub各項目定義変換処理(strData, 16)
+            sub各項目定義変換処理(strData, C_速報在庫)
         End If
 
         If mXml画面定義.Xml季節 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xml季節, ",")
-            sub各項目定義変換処理(strData, 17)
+            sub各項目定義変換処理(strData, C_季節)
         End If
 
 
         If mXml画面定義.Xmlカラー名称 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xmlカラー名称, ",")
-            sub各項目定義変換処理(strData, 18)
+            sub各項目定義変換処理(strData, C_カラー名称)
         End If
 
         If mXml画面定義.Xmlサイズ名称 = Nothing Then
         Else
             strData = Split(mXml画面定義.Xmlサイズ名称, ",")
-            sub各項目定義変換処理(strData, 19)
+            sub各項目定義変換処理(strData, C_サイズ名称)
         End If
 
         ' Xml免税区分 goes to index 20 even though its default line is written after Xml商品. The index
         ' is fixed here, not by position in the file.
         strData = Split(mXml画面定義.Xml免税区分, ",")
-        sub各項目定義変換処理(strData, 20)
+        sub各項目定義変換処理(strData, C_免税区分)
 
         'チェックボックス
         strData = Split(mXml画面定義.Xmlチェック1, ",")
-        subチェックボックス定義変換処理(strData, 1)
+        subチェックボックス定義変換処理(strData, C_チェック1)
 
         strData = Split(mXml画面定義.Xmlチェック2, ",")
-        subチェックボックス定義変換処理(strData, 2)
+        subチェックボックス定義変換処理(strData, C_チェック2)
 
         'ラジオボタン
         strData = Split(mXml画面定義.Xmlラジオ1, ",")
-        subラジオボックス定義変換処理(strData, 1)
+        subラジオボックス定義変換処理(strData, C_ラジオ1)
 
         strData = Split(mXml画面定義.Xmlラジオ2, ",")
-        subラジオボックス定義変換処理(strData, 2)
+        subラジオボックス定義変換処理(strData, C_ラジオ2)
 
         strData = Split(mXml画面定義.Xmlラジオ3, ",")
-        subラジオボックス定義変換処理(strData, 3)
+        subラジオボックス定義変換処理(strData, C_ラジオ3)
 
         '帳票ヘッダー
         strData = Split(mXml画面定義.Xml帳票ヘッダーA, ",")
-        sub帳票ヘッダー項目定義変換処理(strData, 1)
+        sub帳票ヘッダー項目定義変換処理(strData, C_ヘッダー1)
 
         strData = Split(mXml画面定義.Xml帳票ヘッダーB, ",")
-        sub帳票ヘッダー項目定義変換処理(strData, 2)
+        sub帳票ヘッダー項目定義変換処理(strData, C_ヘッダー2)
 
         strData = Split(mXml画面定義.Xml帳票ヘッダーC, ",")
-        sub帳票ヘッダー項目定義変換処理(strData, 3)
+        sub帳票ヘッダー項目定義変換処理(strData, C_ヘッダー3)
 
         strData = Split(mXml画面定義.Xml帳票ヘッダーD, ",")
-        sub帳票ヘッダー項目定義変換処理(strData, 4)
+        sub帳票ヘッダー項目定義変換処理(strData, C_ヘッダー4)
 
         'プリンター
 

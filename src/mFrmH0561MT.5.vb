@@ -81,7 +81,7 @@ Partial Public Class mFrmH0561MT
             ' item parses fields 13 and 14 with CLng, so non-numeric text there throws
             ' InvalidCastException.
             Select Case intI
-                Case 12, 15, 18, 19
+                Case C_品番, C_メーカー名称, C_カラー名称, C_サイズ名称
                     .mstrInitFrom = strData(13).Trim
                     .mstrInitTo = strData(14).Trim
                 Case Else
@@ -104,7 +104,7 @@ Partial Public Class mFrmH0561MT
         ' Returns Nothing when item 20 is not enabled (mintFlag <> 1) or when no row matches, and
         ' the callers then put Nothing in the name label. Rows.Find needs a primary key on
         ' gdtbMenzei, and the single key value is passed as a one-element array.
-        If gudt項目Data(20).mintFlag <> 1 Then
+        If gudt項目Data(C_免税区分).mintFlag <> 1 Then
             Return strNm
         End If
 
@@ -138,7 +138,7 @@ Partial Public Class mFrmH0561MT
             ' An empty From takes the configured initial value, and gblnERR_On is raised so the
             ' fill is flagged.
             If txt免税区分F.Text = Nothing Then
-                txt免税区分F.Text = CStr(gudt項目Data(20).mlngInitFrom)
+                txt免税区分F.Text = CStr(gudt項目Data(C_免税区分).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -176,7 +176,7 @@ Partial Public Class mFrmH0561MT
         Else
             ' An empty To takes the configured initial value, and focus is pulled back to it.
             If txt免税区分T.Text = Nothing Then
-                txt免税区分T.Text = CStr(gudt項目Data(20).mlngInitTo)
+                txt免税区分T.Text = CStr(gudt項目Data(C_免税区分).mlngInitTo)
                 Me.txt免税区分T.Focus()
                 gblnERR_On = True
             End If
@@ -215,7 +215,7 @@ Partial Public Class mFrmH0561MT
     Private Sub txt免税区分F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt免税区分F.KeyDown
         ' Copying From into To is enabled per item by mintCopyFlag = 1. Without it, Enter does
         ' nothing here.
-        If gudt項目Data(20).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_免税区分).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         ' Val returns 0 for "0" and also for text without a leading number, so neither arms the
@@ -236,7 +236,7 @@ Partial Public Class mFrmH0561MT
     '****
     Private Sub lbl免税区分_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl免税区分.MouseClick
         ' A label click runs subタグ処理 only when mintToTxtFlag is not 1.
-        If gudt項目Data(20).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_免税区分).mintToTxtFlag <> 1 Then
             Me.ActiveControl = txt免税区分F
             Call subタグ処理()
         End If
@@ -245,7 +245,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDown
         ' While open, the combo is widened to 146 px at PosX+120 so its list is readable. For
         ' example, PosX 100 gives a left edge of 220.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(20).mintPosX) + 120, gudt項目Data(20).mintPosY, 146, 20)
+        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 120, gudt項目Data(C_免税区分).mintPosY, 146, 20)
         Me.cbo免税区分F.MaxDropDownItems = 10
     End Sub
 
@@ -253,7 +253,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDownClosed
         ' When closed, it shrinks back to a 20 px button at PosX+245, e.g. 345 for PosX 100. The
         ' offsets must match the layout used elsewhere for these controls.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(20).mintPosX) + 245, gudt項目Data(20).mintPosY, 20, 20)
+        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 245, gudt項目Data(C_免税区分).mintPosY, 20, 20)
         Me.cbo免税区分F.Refresh()
         Me.txt免税区分T.Focus()
 
@@ -263,13 +263,13 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDown
         ' The To combo uses the same scheme shifted right: PosX+288 while open and PosX+413 when
         ' closed.
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(20).mintPosX) + 288, gudt項目Data(20).mintPosY, 146, 20)
+        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 288, gudt項目Data(C_免税区分).mintPosY, 146, 20)
         Me.cbo免税区分T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo免税区分T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDownClosed
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(20).mintPosX) + 413, gudt項目Data(20).mintPosY, 20, 20)
+        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 413, gudt項目Data(C_免税区分).mintPosY, 20, 20)
         Me.cbo免税区分T.Refresh()
         Me.txt免税区分T.Focus()
         ' After focusing the To text box, this moves on to the next tab-stop control, so a pick in
@@ -290,7 +290,7 @@ Partial Public Class mFrmH0561MT
         lbl免税区分F.Text = fncMenzei_Nm_Get(CInt(drw("CD")))
 
         ' With mintCopyFlag = 1, a pick in the From list fills To as well, both code and name.
-        If gudt項目Data(20).mintCopyFlag = 1 Then
+        If gudt項目Data(C_免税区分).mintCopyFlag = 1 Then
             txt免税区分T.Text = txt免税区分F.Text
             lbl免税区分T.Text = lbl免税区分F.Text
         End If
@@ -315,7 +315,7 @@ Partial Public Class mFrmH0561MT
         Dim ObjArray(0) As Object
         Dim strNm As String = Nothing
 
-        If gudt項目Data(17).mintFlag <> 1 Then
+        If gudt項目Data(C_季節).mintFlag <> 1 Then
             Return strNm
         End If
 
@@ -346,7 +346,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt季節F.NnsErrValue) = True Then
         Else
             If txt季節F.Text = Nothing Then
-                txt季節F.Text = CStr(gudt項目Data(17).mlngInitFrom)
+                txt季節F.Text = CStr(gudt項目Data(C_季節).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -378,7 +378,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt季節T.NnsErrValue) = True Then
         Else
             If txt季節T.Text = Nothing Then
-                txt季節T.Text = CStr(gudt項目Data(17).mlngInitTo)
+                txt季節T.Text = CStr(gudt項目Data(C_季節).mlngInitTo)
                 Me.txt季節T.Focus()
                 gblnERR_On = True
             End If
@@ -409,7 +409,7 @@ Partial Public Class mFrmH0561MT
     '   Enterを押したときの処理
     '****
     Private Sub txt季節F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt季節F.KeyDown
-        If gudt項目Data(17).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_季節).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         If e.KeyCode = Keys.Return Then        '0値の時を判断できるように。’98/03/18
@@ -427,20 +427,20 @@ Partial Public Class mFrmH0561MT
     ' Clickイベント
     '****
     Private Sub lbl季節_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl季節.MouseClick
-        If gudt項目Data(17).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_季節).mintToTxtFlag <> 1 Then
             Me.ActiveControl = txt季節F
             Call subタグ処理()
         End If
     End Sub
 
     Private Sub cbo季節F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDown
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(17).mintPosX) + 120, gudt項目Data(17).mintPosY, 146, 20)
+        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 120, gudt項目Data(C_季節).mintPosY, 146, 20)
         Me.cbo季節F.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDownClosed
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(17).mintPosX) + 245, gudt項目Data(17).mintPosY, 20, 20)
+        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 245, gudt項目Data(C_季節).mintPosY, 20, 20)
         Me.cbo季節F.Refresh()
         Me.txt季節T.Focus()
 
@@ -448,13 +448,13 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub cbo季節T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDown
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(17).mintPosX) + 288, gudt項目Data(17).mintPosY, 146, 20)
+        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 288, gudt項目Data(C_季節).mintPosY, 146, 20)
         Me.cbo季節T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDownClosed
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(17).mintPosX) + 413, gudt項目Data(17).mintPosY, 20, 20)
+        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 413, gudt項目Data(C_季節).mintPosY, 20, 20)
         Me.cbo季節T.Refresh()
         Me.txt季節T.Focus()
         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
@@ -468,7 +468,7 @@ Partial Public Class mFrmH0561MT
         txt季節F.Text = Format(CInt(drw("CD")), "####0")
         lbl季節F.Text = fncKisetu_Nm_Get(CInt(drw("CD")))
 
-        If gudt項目Data(17).mintCopyFlag = 1 Then
+        If gudt項目Data(C_季節).mintCopyFlag = 1 Then
             txt季節T.Text = txt季節F.Text
             lbl季節T.Text = lbl季節F.Text
         End If
@@ -498,7 +498,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt最終売上F.NnsErrValue) = True Then
         Else
             If txt最終売上F.Text = Nothing Then
-                txt最終売上F.Text = CStr(gudt項目Data(11).mlngInitFrom)
+                txt最終売上F.Text = CStr(gudt項目Data(C_最終売上).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -526,7 +526,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt最終売上T.NnsErrValue) = True Then
         Else
             If txt最終売上T.Text = Nothing Then
-                txt最終売上T.Text = CStr(gudt項目Data(11).mlngInitTo)
+                txt最終売上T.Text = CStr(gudt項目Data(C_最終売上).mlngInitTo)
                 Me.txt最終売上T.Focus()
                 gblnERR_On = True
             End If
@@ -557,7 +557,7 @@ Partial Public Class mFrmH0561MT
     '   Enterを押したときの処理
     '****
     Private Sub txt最終売上F_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt最終売上F.KeyDown
-        If gudt項目Data(11).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_最終売上).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         If e.KeyCode = Keys.Return Then        '0値の時を判断できるように。’98/03/18
@@ -575,7 +575,7 @@ Partial Public Class mFrmH0561MT
     ' Clickイベント
     '****
     Private Sub lbl最終売上_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl最終売上.MouseClick
-        If gudt項目Data(11).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_最終売上).mintToTxtFlag <> 1 Then
             Me.ActiveControl = txt最終売上F
             Call subタグ処理()
         End If
@@ -606,7 +606,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt登録日付F.NnsErrValue) = True Then
         Else
             If txt登録日付F.Text = Nothing Then
-                txt登録日付F.Text = CStr(gudt項目Data(10).mlngInitFrom)
+                txt登録日付F.Text = CStr(gudt項目Data(C_登録日付).mlngInitFrom)
                 gblnERR_On = True
             End If
 
@@ -633,7 +633,7 @@ Partial Public Class mFrmH0561MT
         If gblnChk_Cancel = True Or CBool(txt登録日付T.NnsErrValue) = True Then
         Else
             If txt登録日付T.Text = Nothing Then
-                txt登録日付T.Text = CStr(gudt項目Data(10).mlngInitTo)
+                txt登録日付T.Text = CStr(gudt項目Data(C_登録日付).mlngInitTo)
                 Me.txt登録日付T.Focus()
                 gblnERR_On = True
             End If

@@ -3,7 +3,7 @@ Partial Public Class mFrmH0561MT
 
     Private Sub txt登録日付F_KeyDown(sender As Object, e As KeyEventArgs) Handles txt登録日付F.KeyDown
 
-        If gudt項目Data(10).mintCopyFlag = 1 Then
+        If gudt項目Data(C_登録日付).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 ' Enter on a blank box, or one whose Val is 0 (non-numeric text gives 0), leaves
                 ' gblnFromTo unchanged.
@@ -18,7 +18,7 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub lbl登録日付_MouseClick(sender As Object, e As MouseEventArgs) Handles lbl登録日付.MouseClick
-        If gudt項目Data(10).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_登録日付).mintToTxtFlag <> 1 Then
             Me.ActiveControl = txt登録日付F
             Call subタグ処理()
         End If
@@ -50,7 +50,7 @@ Partial Public Class mFrmH0561MT
         blnTABLE2 = False
 
         'メーカー名称が入っていた場合、MAKER結合
-        If gudt項目Data(15).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー名称).mintFlag = 1 Then
             If txtメーカー名称.Text.Trim <> Nothing Then
                 blnTABLE2 = True
             End If

@@ -29,7 +29,7 @@ Partial Public Class mFrmH0561MT
 				' Anything else gives BETWEEN From AND To.
 				Select Case i
 					'店舗-----------------------------------------------------------------------------------------------------
-					Case 1
+					Case C_店舗
 						' CInt throws on blank or non-numeric text, so both boxes must hold digits
 						' before this runs. Converting first also means only a number, never raw
 						' text, is written into the SQL.
@@ -42,7 +42,7 @@ Partial Public Class mFrmH0561MT
 							strWhere = strWhere & " AND " & " A.TENPO" & " BETWEEN " & CInt(Me.txt店舗F.Text) & " AND " & CInt(Me.txt店舗T.Text)
 						End If
 						'部門-----------------------------------------------------------------------------------------------------
-					Case 2
+					Case C_部門
 						If CInt(Me.txt部門F.Text) = 0 And CInt(Me.txt部門T.Text) = 9999 Then
 						ElseIf CInt(Me.txt部門F.Text) = CInt(Me.txt部門T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.BUMON" & " = " & CInt(Me.txt部門F.Text)
@@ -51,7 +51,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'仕入先--------------------------------------------------------------------------------------
-					Case 3
+					Case C_仕入
 						If CInt(Me.txt仕入F.Text) = 0 And CInt(Me.txt仕入T.Text) = 999999 Then
 						ElseIf CInt(Me.txt仕入F.Text) = CInt(Me.txt仕入T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.SIIRE" & " = " & CInt(Me.txt仕入F.Text)
@@ -60,7 +60,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'メーカー-----------------------------------------------------------------------------------
-					Case 4
+					Case C_メーカー
 						If CInt(Me.txtメーカF.Text) = 0 And CInt(Me.txtメーカT.Text) = 999999999 Then
 						ElseIf CInt(Me.txtメーカF.Text) = CInt(Me.txtメーカT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.MAKER" & " = " & CInt(Me.txtメーカF.Text)
@@ -69,7 +69,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'クラス-------------------------------------------------------------------------------------------
-					Case 5
+					Case C_クラス
 						If CInt(Me.txtクラスF.Text) = 0 And CInt(Me.txtクラスT.Text) = 9999 Then
 						ElseIf CInt(Me.txtクラスF.Text) = CInt(Me.txtクラスT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.CLASS" & " = " & CInt(Me.txtクラスF.Text)
@@ -78,7 +78,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'レポート------------------------------------------------------------------------------------------
-					Case 6
+					Case C_レポート
 						If CInt(Me.txtレポートF.Text) = 0 And CInt(Me.txtレポートT.Text) = 9999 Then
 						ElseIf CInt(Me.txtレポートF.Text) = CInt(Me.txtレポートT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.REPOT" & " = " & CInt(Me.txtレポートF.Text)
@@ -86,7 +86,7 @@ Partial Public Class mFrmH0561MT
 							strWhere = strWhere & " AND " & " A.REPOT" & " BETWEEN " & CInt(Me.txtレポートF.Text) & " AND " & CInt(Me.txtレポートT.Text)
 						End If
 						'商品コード------------------------------------------------------------------------------------
-					Case 7
+					Case C_商品
 						' CLng is used because the maximum of 9999999999999 is larger than Int32
 						' allows (2147483647). CInt would overflow here.
 						If CLng(Me.txt商品F.Text) = 0 And CLng(Me.txt商品T.Text) = 9999999999999 Then
@@ -96,7 +96,7 @@ Partial Public Class mFrmH0561MT
 							strWhere = strWhere & " AND " & " A.CD   " & " BETWEEN " & CLng(Me.txt商品F.Text) & " AND " & CLng(Me.txt商品T.Text)
 						End If
 						'担当者-----------------------------------------------------------------------------------------
-					Case 8
+					Case C_担当者
 						If CLng(Me.txt担当者F.Text) = 0 And CLng(Me.txt担当者T.Text) = 99999 Then
 						ElseIf CLng(Me.txt担当者F.Text) = CLng(Me.txt担当者T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.TANTO" & " = " & CLng(Me.txt担当者F.Text)
@@ -105,7 +105,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'棚番号-----------------------------------------------------------------------------------------------
-					Case 9
+					Case C_棚番号
 						If CInt(Me.txt棚番号F.Text) = 0 And CInt(Me.txt棚番号T.Text) = 99999999 Then
 						ElseIf CInt(Me.txt棚番号F.Text) = CInt(Me.txt棚番号T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.TANABAN" & " = " & CInt(Me.txt棚番号F.Text)
@@ -114,7 +114,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'登録日付---------------------------------------------------------------------
-					Case 10
+					Case C_登録日付
 						' Slashes are stripped so the date text compares as a plain number, e.g.
 						' "1234/56/78" becomes 12345678. The full-range check is 0 to 99999999.
 						If CInt(Replace(Me.txt登録日付F.Text, "/", "")) = 0 And CInt(Replace(Me.txt登録日付T.Text, "/", "")) = 99999999 Then
@@ -125,7 +125,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'最終売上日-----------------------------------------------------------------------------------------
-					Case 11
+					Case C_最終売上
 						If CInt(Replace(Me.txt最終売上F.Text, "/", "")) = 0 And CInt(Replace(Me.txt最終売上T.Text, "/", "")) = 99999999 Then
 						ElseIf CInt(Replace(Me.txt最終売上F.Text, "/", "")) = CInt(Replace(Me.txt最終売上T.Text, "/", "")) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.UDATE = " & CInt(Replace(Me.txt最終売上F.Text, "/", ""))
@@ -134,7 +134,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'品番------------------------------------------------------------------
-					Case 12
+					Case C_品番
 						' A blank From is replaced with one space so it can equal NVL(A.HINBAN,'
 						' '), which maps null item numbers to a space. This also writes the space
 						' back into the text box.
@@ -150,7 +150,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'カラーNO--------------------------------------------------------------------------------------------
-					Case 13
+					Case C_カラー
 						If CInt(Me.txtカラーF.Text) = 0 And CInt(Me.txtカラーT.Text) = 9999 Then
 						ElseIf CInt(Me.txtカラーF.Text) = CInt(Me.txtカラーT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.COLONO" & " = " & CInt(Me.txtカラーF.Text)
@@ -158,7 +158,7 @@ Partial Public Class mFrmH0561MT
 							strWhere = strWhere & " AND " & " A.COLONO" & " BETWEEN " & CInt(Me.txtカラーF.Text) & " AND " & CInt(Me.txtカラーT.Text)
 						End If
 						'サイズ----------------------------------------------------------------------------------------------
-					Case 14
+					Case C_サイズ
 						If CInt(Me.txtサイズF.Text) = 0 And CInt(Me.txtサイズT.Text) = 9999 Then
 						ElseIf CInt(Me.txtサイズF.Text) = CInt(Me.txtサイズT.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.SIZENO" & " = " & CInt(Me.txtサイズF.Text)
@@ -167,7 +167,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'速報在庫-------------------------------------------------------------------------
-					Case 16
+					Case C_速報在庫
 						If CInt(Me.txt速報在庫F.Text) = 0 And CInt(Me.txt速報在庫T.Text) = 9999 Then
 						ElseIf CInt(Me.txt速報在庫F.Text) = CInt(Me.txt速報在庫T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.ZKOSU" & " = " & CInt(Me.txt速報在庫F.Text)
@@ -176,7 +176,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'季節-----------------------------------------------------------------------------------------------
-					Case 17
+					Case C_季節
 						If CInt(Me.txt季節F.Text) = 0 And CInt(Me.txt季節T.Text) = 9999 Then
 						ElseIf CInt(Me.txt季節F.Text) = CInt(Me.txt季節T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " A.KISETU" & " = " & CInt(Me.txt季節F.Text)
@@ -185,7 +185,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'カラー----------------------------------------------------------------------------------
-					Case 18
+					Case C_カラー名称
 						' For the name fields the full range is blank to "zzzzzzzzzz", compared
 						' after Trim.
 						If Trim(Me.txtカラー名称F.Text) = "" And Trim(Me.txtカラー名称T.Text) = "zzzzzzzzzz" Then
@@ -198,7 +198,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'サイズ--------------------------------------------------------------------------
-					Case 19
+					Case C_サイズ名称
 						If Trim(Me.txtサイズ名称F.Text) = "" And Trim(Me.txtサイズ名称T.Text) = "zzzzzzzzzz" Then
 						ElseIf Trim(Me.txtサイズ名称F.Text) = Trim(Me.txtサイズ名称T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then
 							strWhere = strWhere & " AND " & " NVL(A.SSIZE,' ')" & " = " & "'" & Replace(Trim(Me.txtサイズ名称F.Text), "'", "''") & "'"
@@ -207,7 +207,7 @@ Partial Public Class mFrmH0561MT
 						End If
 
 						'免税区分---------------------------------------------------------------------
-					Case 20
+					Case C_免税区分
 						' The tax-exemption class is one digit, so its full range is 0 to 9.
 						If CInt(Me.txt免税区分F.Text) = 0 And CInt(Me.txt免税区分T.Text) = 9 Then
 						ElseIf CInt(Me.txt免税区分F.Text) = CInt(Me.txt免税区分T.Text) Or gudt項目Data(i).mintToTxtFlag = 0 Then

@@ -124,7 +124,7 @@ Partial Public Class mFrmH0561MT
         subGetMakerNM()
 
         '項目1:店舗選択の場合
-        If gudt項目Data(1).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = 1 Then
             '　店舗用コンボボックスに店舗を設定
             cbo店舗F.DataSource = gdtbTenpo
             cbo店舗F.DisplayMember = "NM"
@@ -134,7 +134,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目2:部門選択の場合
-        If gudt項目Data(2).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
             '　部門用コンボボックスに部門を設定
             cbo部門F.DataSource = gdtbBumon
             cbo部門F.DisplayMember = "NM"
@@ -144,7 +144,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目3:仕入先選択の場合
-        If gudt項目Data(3).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = 1 Then
             '　仕入先用コンボボックスに仕入先を設定
             cbo仕入F.DataSource = gdtbSiire
             cbo仕入F.DisplayMember = "NM"
@@ -154,7 +154,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目4:メーカー選択の場合
-        If gudt項目Data(4).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = 1 Then
             '　メーカー用コンボボックスにメーカーを設定
             cboメーカF.DataSource = gdtbMaker
             cboメーカF.DisplayMember = "NM"
@@ -164,7 +164,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目5:クラス選択の場合
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = 1 Then
             subGetClassNM()
             '　クラス用コンボボックスにクラスを設定
             cboクラスF.DataSource = gdtbClass
@@ -175,7 +175,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目8:担当者選択の場合
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_担当者).mintFlag = 1 Then
             subGetTantoNM()
             '　担当者用コンボボックスに担当者を設定
             cbo担当者F.DataSource = gdtbTanto
@@ -186,12 +186,12 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目12:品番選択の場合
-        If gudt項目Data(12).mintFlag = 1 Then
+        If gudt項目Data(C_品番).mintFlag = 1 Then
             subGetHinbanNM()
         End If
 
         '項目13:カラー選択の場合
-        If gudt項目Data(13).mintFlag = 1 Then
+        If gudt項目Data(C_カラー).mintFlag = 1 Then
             '　カラー用コンボボックスにカラーを設定
             Call subGetSname(8, gdtbColor)
 
@@ -213,7 +213,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目14:サイズ選択の場合
-        If gudt項目Data(14).mintFlag = 1 Then
+        If gudt項目Data(C_サイズ).mintFlag = 1 Then
             '　サイズ用コンボボックスにサイズを設定
             Call subGetSname(6, gdtbSize)
 
@@ -235,7 +235,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目17:季節選択の場合
-        If gudt項目Data(17).mintFlag = 1 Then
+        If gudt項目Data(C_季節).mintFlag = 1 Then
             ' The 3 here must match mintMain = 3 below and the 1303 lookup.
             Call subGetSname(3, gdtbKisetu)
 
@@ -258,7 +258,7 @@ Partial Public Class mFrmH0561MT
         End If
 
         '項目20:免税区分選択の場合
-        If gudt項目Data(20).mintFlag = 1 Then
+        If gudt項目Data(C_免税区分).mintFlag = 1 Then
             '　免税区分用コンボボックスに免税区分を設定
             Call subGetMenkbn(gdtbMenzei)
 
@@ -317,7 +317,7 @@ Partial Public Class mFrmH0561MT
                     .項目定義_File = mstr商品抽出一覧_File
                     .lng担当者 = CntHP.mcntHP_NAME(8)
                     ' Both full-width and half-width spaces are removed from the title.
-                    .HeaderTitle = Replace(Replace(gudt項目Data(0).mstrMemo1, "　", ""), " ", "")
+                    .HeaderTitle = Replace(Replace(gudt項目Data(C_タイトル).mstrMemo1, "　", ""), " ", "")
                     ' ReDim takes an upper bound, so each array gets intcnt + 1 slots. For
                     ' example, 3 rows give arrays of 4, with indices 0 to 2 filled and SYOHN_Max =
                     ' 3. The receiving form has to rely on SYOHN_Max, not on the array length.
@@ -439,31 +439,31 @@ Partial Public Class mFrmH0561MT
             If intMAIN = 30 Then
 
                 'メーカー　最終
-                If gudt項目Data(4).mintFlag = 0 Then
+                If gudt項目Data(C_メーカー).mintFlag = 0 Then
 
                     ' When maker is not a selectable item, the lookup is offered the whole range 0
                     ' to 999999999.
                     .mblnInCond1_Flag = True
-                    .mstrInCond1_Name = Replace(gudt項目Data(4).mstrName, "*", "")
+                    .mstrInCond1_Name = Replace(gudt項目Data(C_メーカー).mstrName, "*", "")
                     .mlngInCond1_From = 0
                     .mlngInCond1_To = 999999999
 
                 Else
 
                     'メーカーFromToが同じor最後の場合
-                    If gudt項目Data(4).mintToTxtFlag = 0 OrElse CType(Me.txtメーカF.Text, Integer) = CType(Me.txtメーカT.Text, Integer) Then
+                    If gudt項目Data(C_メーカー).mintToTxtFlag = 0 OrElse CType(Me.txtメーカF.Text, Integer) = CType(Me.txtメーカT.Text, Integer) Then
 
                         ' With no To box, or equal From and To codes, the range is the single From
                         ' code.
                         .mblnInCond1_Flag = False
-                        .mstrInCond1_Name = Replace(gudt項目Data(4).mstrName, "*", "")
+                        .mstrInCond1_Name = Replace(gudt項目Data(C_メーカー).mstrName, "*", "")
                         .mlngInCond1_From = CType(Me.txtメーカF.Text, Integer)
                         .mlngInCond1_To = CType(Me.txtメーカF.Text, Integer)
 
                     Else
 
                         .mblnInCond1_Flag = True
-                        .mstrInCond1_Name = Replace(gudt項目Data(4).mstrName, "*", "")
+                        .mstrInCond1_Name = Replace(gudt項目Data(C_メーカー).mstrName, "*", "")
                         .mlngInCond1_From = CType(Me.txtメーカF.Text, Integer)
                         .mlngInCond1_To = CType(Me.txtメーカT.Text, Integer)
 

@@ -22,7 +22,7 @@ Partial Public Class mFrmH0561MT
 
         ' Returns Nothing, not a name, when colour names are switched off (flag not 1) or the code
         ' is not in the table. The label that receives it then shows blank.
-        If gudt項目Data(13).mintFlag <> 1 Then Exit Function
+        If gudt項目Data(C_カラー).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
         ' Rows.Find searches on the table's primary key, which must be a single column holding the
@@ -63,7 +63,7 @@ Partial Public Class mFrmH0561MT
             If txtカラーF.Text = Nothing Then
                 ' An empty From is filled with the configured start value and still flagged in
                 ' gblnERR_On.
-                txtカラーF.Text = gudt項目Data(13).mlngInitFrom
+                txtカラーF.Text = gudt項目Data(C_カラー).mlngInitFrom
                 gblnERR_On = True
             End If
             'ｶﾗｰ名称の表示
@@ -109,7 +109,7 @@ Partial Public Class mFrmH0561MT
             '入力チェック
             If txtカラーT.Text = Nothing Then
                 ' An empty To gets the configured end value, and focus is sent back to To.
-                txtカラーT.Text = gudt項目Data(13).mlngInitTo
+                txtカラーT.Text = gudt項目Data(C_カラー).mlngInitTo
                 txtカラーT.Focus()
                 gblnERR_On = True
             End If
@@ -151,7 +151,7 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub txtカラーF_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtカラーF.KeyDown
         ' With the copy flag off, Enter does nothing here.
-        If gudt項目Data(13).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_カラー).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         ' This only arms the copy. The copy itself happens when focus next leaves From.
@@ -172,7 +172,7 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub lblカラー_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblカラー.MouseClick
         ' With mintToTxtFlag at 1, clicking the caption does nothing.
-        If gudt項目Data(13).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_カラー).mintToTxtFlag = 1 Then
             Exit Sub
         End If
 
@@ -189,8 +189,8 @@ Partial Public Class mFrmH0561MT
         ' Opening the list widens it to 146 px starting at PosX+120, so it ends at PosX+266. The
         ' closed box is 20 px at PosX+245 and ends at PosX+265. The list therefore grows leftward
         ' while its right edge stays within a pixel of the button.
-        Me.cboカラーF.SetBounds(gudt項目Data(13).mintPosX + 120, _
-                                 gudt項目Data(13).mintPosY, 146, 20)
+        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + 120, _
+                                 gudt項目Data(C_カラー).mintPosY, 146, 20)
 
         ' Limits the open list to ten visible rows. It is set again on every open.
         Me.cboカラーF.MaxDropDownItems = 10
@@ -205,8 +205,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboカラーF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboカラーF.DropDownClosed
         ' Puts back the 20 px button at PosX+245. Bounds are absolute, so the list can open and
         ' close any number of times without drifting.
-        Me.cboカラーF.SetBounds(gudt項目Data(13).mintPosX + 245, _
-                                 gudt項目Data(13).mintPosY, 20, 20)
+        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + 245, _
+                                 gudt項目Data(C_カラー).mintPosY, 20, 20)
         Me.cboカラーF.Refresh()
 
         ' After the From list closes, input continues in the To box.
@@ -222,8 +222,8 @@ Partial Public Class mFrmH0561MT
 
         ' The To list runs from PosX+288 to PosX+434, one pixel past the closed button's span of
         ' PosX+413 to PosX+433.
-        Me.cboカラーT.SetBounds(gudt項目Data(13).mintPosX + 288, _
-                                 gudt項目Data(13).mintPosY, 146, 20)
+        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + 288, _
+                                 gudt項目Data(C_カラー).mintPosY, 146, 20)
 
         Me.cboカラーT.MaxDropDownItems = 10
 
@@ -236,8 +236,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboカラーT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboカラーT.DropDownClosed
 
-        Me.cboカラーT.SetBounds(gudt項目Data(13).mintPosX + 413, _
-                                 gudt項目Data(13).mintPosY, 20, 20)
+        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + 413, _
+                                 gudt項目Data(C_カラー).mintPosY, 20, 20)
         Me.cboカラーT.Refresh()
 
         txtカラーT.Focus()
@@ -267,7 +267,7 @@ Partial Public Class mFrmH0561MT
 
         ' With the copy flag on, picking a From value also fills To, so the range starts as a
         ' single code.
-        If gudt項目Data(13).mintCopyFlag = 1 Then
+        If gudt項目Data(C_カラー).mintCopyFlag = 1 Then
             txtカラーT.Text = txtカラーF.Text
             lblカラーT.Text = lblカラーF.Text
         End If
@@ -301,7 +301,7 @@ Partial Public Class mFrmH0561MT
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
-        If gudt項目Data(5).mintFlag <> 1 Then Exit Function
+        If gudt項目Data(C_クラス).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
         drw = gdtbClass.Rows.Find(key)
@@ -334,7 +334,7 @@ Partial Public Class mFrmH0561MT
             '入力チェック
             If txtクラスF.Text = Nothing Then
                 ' An empty From takes the configured start value and is still flagged as an error.
-                txtクラスF.Text = gudt項目Data(5).mlngInitFrom
+                txtクラスF.Text = gudt項目Data(C_クラス).mlngInitFrom
                 gblnERR_On = True
             End If
             'クラス名称の表示
@@ -374,7 +374,7 @@ Partial Public Class mFrmH0561MT
 
             '入力チェック
             If txtクラスT.Text = Nothing Then
-                txtクラスT.Text = gudt項目Data(5).mlngInitTo
+                txtクラスT.Text = gudt項目Data(C_クラス).mlngInitTo
                 txtクラスT.Focus()
                 gblnERR_On = True
             End If
@@ -410,7 +410,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    コピー無しの場合フォーカスを移動する、同一値なら全てコピー
     '***********************************************************************************
     Private Sub txtクラスF_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtクラスF.KeyDown
-        If gudt項目Data(5).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_クラス).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         If e.KeyCode = Keys.Enter Then
@@ -429,7 +429,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ： 
     '***********************************************************************************
     Private Sub lblクラス_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblクラス.MouseClick
-        If gudt項目Data(5).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_クラス).mintToTxtFlag = 1 Then
             Exit Sub
         End If
 
@@ -445,8 +445,8 @@ Partial Public Class mFrmH0561MT
 
         ' Same geometry as colour: 120+146 while open and 245+20 when closed, both ending near
         ' PosX+266.
-        Me.cboクラスF.SetBounds(gudt項目Data(5).mintPosX + 120, _
-                                 gudt項目Data(5).mintPosY, 146, 20)
+        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + 120, _
+                                 gudt項目Data(C_クラス).mintPosY, 146, 20)
 
         Me.cboクラスF.MaxDropDownItems = 10
 
@@ -458,8 +458,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboクラスF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboクラスF.DropDownClosed
-        Me.cboクラスF.SetBounds(gudt項目Data(5).mintPosX + 245, _
-                                 gudt項目Data(5).mintPosY, 20, 20)
+        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + 245, _
+                                 gudt項目Data(C_クラス).mintPosY, 20, 20)
         Me.cboクラスF.Refresh()
 
         txtクラスT.Focus()
@@ -474,8 +474,8 @@ Partial Public Class mFrmH0561MT
 
         ' The open To list ends at PosX+434, matching the closed button at PosX+413 that ends at
         ' PosX+433.
-        Me.cboクラスT.SetBounds(gudt項目Data(5).mintPosX + 288, _
-                                 gudt項目Data(5).mintPosY, 146, 20)
+        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + 288, _
+                                 gudt項目Data(C_クラス).mintPosY, 146, 20)
 
         Me.cboクラスT.MaxDropDownItems = 10
 
@@ -488,8 +488,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboクラスT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboクラスT.DropDownClosed
 
-        Me.cboクラスT.SetBounds(gudt項目Data(5).mintPosX + 413, _
-                                 gudt項目Data(5).mintPosY, 20, 20)
+        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + 413, _
+                                 gudt項目Data(C_クラス).mintPosY, 20, 20)
         Me.cboクラスT.Refresh()
 
         txtクラスT.Focus()
@@ -514,7 +514,7 @@ Partial Public Class mFrmH0561MT
         lblクラスF.Text = fncClass_Nm_Get(CInt(row.Item("CD")))
 
         ' With the copy flag on, To follows the From pick at once.
-        If gudt項目Data(5).mintCopyFlag = 1 Then
+        If gudt項目Data(C_クラス).mintCopyFlag = 1 Then
             txtクラスT.Text = txtクラスF.Text
             lblクラスT.Text = lblクラスF.Text
         End If
@@ -547,7 +547,7 @@ Partial Public Class mFrmH0561MT
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
-        If gudt項目Data(14).mintFlag <> 1 Then Exit Function
+        If gudt項目Data(C_サイズ).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
         drw = gdtbSize.Rows.Find(key)
@@ -579,7 +579,7 @@ Partial Public Class mFrmH0561MT
 
             If txtサイズF.Text = Nothing Then
                 ' An empty From takes the configured start value and is still flagged as an error.
-                txtサイズF.Text = gudt項目Data(14).mlngInitFrom
+                txtサイズF.Text = gudt項目Data(C_サイズ).mlngInitFrom
                 gblnERR_On = True
             End If
             'サイズ名称の表示
@@ -618,7 +618,7 @@ Partial Public Class mFrmH0561MT
         If Not (gblnChk_Cancel = True Or txtサイズT.NnsErrValue = True) Then
 
             If txtサイズT.Text = Nothing Then
-                txtサイズT.Text = gudt項目Data(14).mlngInitTo
+                txtサイズT.Text = gudt項目Data(C_サイズ).mlngInitTo
                 txtサイズT.Focus()
                 gblnERR_On = True
             End If
@@ -654,7 +654,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    コピー無しの場合フォーカスを移動する、同一値なら全てコピー
     '***********************************************************************************
     Private Sub txtサイズF_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtサイズF.KeyDown
-        If gudt項目Data(14).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_サイズ).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         If e.KeyCode = Keys.Enter Then
@@ -674,7 +674,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ： 
     '***********************************************************************************
     Private Sub lblサイズ_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblサイズ.MouseClick
-        If gudt項目Data(14).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_サイズ).mintToTxtFlag = 1 Then
             Exit Sub
         End If
 
@@ -689,8 +689,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboサイズF_DropDown(sender As Object, e As System.EventArgs) Handles cboサイズF.DropDown
 
         ' Opens 146 px wide from PosX+120; the closed button spans PosX+245 to PosX+265.
-        Me.cboサイズF.SetBounds(gudt項目Data(14).mintPosX + 120, _
-                                 gudt項目Data(14).mintPosY, 146, 20)
+        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + 120, _
+                                 gudt項目Data(C_サイズ).mintPosY, 146, 20)
 
         Me.cboサイズF.MaxDropDownItems = 10
 
@@ -702,8 +702,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboサイズF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboサイズF.DropDownClosed
-        Me.cboサイズF.SetBounds(gudt項目Data(14).mintPosX + 245, _
-                                 gudt項目Data(14).mintPosY, 20, 20)
+        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + 245, _
+                                 gudt項目Data(C_サイズ).mintPosY, 20, 20)
         Me.cboサイズF.Refresh()
 
         txtサイズT.Focus()
@@ -716,8 +716,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboサイズT_DropDown(sender As Object, e As System.EventArgs) Handles cboサイズT.DropDown
 
-        Me.cboサイズT.SetBounds(gudt項目Data(14).mintPosX + 288, _
-                                 gudt項目Data(14).mintPosY, 146, 20)
+        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + 288, _
+                                 gudt項目Data(C_サイズ).mintPosY, 146, 20)
 
         Me.cboサイズT.MaxDropDownItems = 10
 
@@ -730,8 +730,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboサイズT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboサイズT.DropDownClosed
 
-        Me.cboサイズT.SetBounds(gudt項目Data(14).mintPosX + 413, _
-                                 gudt項目Data(14).mintPosY, 20, 20)
+        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + 413, _
+                                 gudt項目Data(C_サイズ).mintPosY, 20, 20)
         Me.cboサイズT.Refresh()
 
         txtサイズT.Focus()
@@ -754,7 +754,7 @@ Partial Public Class mFrmH0561MT
         txtサイズF.Text = Format(CInt(row.Item("CD")), "####0")
         lblサイズF.Text = fncSize_Nm_Get(CInt(row.Item("CD")))
 
-        If gudt項目Data(14).mintCopyFlag = 1 Then
+        If gudt項目Data(C_サイズ).mintCopyFlag = 1 Then
             txtサイズT.Text = txtサイズF.Text
             lblサイズT.Text = lblサイズF.Text
         End If
@@ -786,7 +786,7 @@ Partial Public Class mFrmH0561MT
         Dim key(0) As Object
         Dim strCD_nm As String = Nothing
 
-        If gudt項目Data(4).mintFlag <> 1 Then Exit Function
+        If gudt項目Data(C_メーカー).mintFlag <> 1 Then Exit Function
 
         key(0) = intCd
         drw = gdtbMaker.Rows.Find(key)
@@ -817,7 +817,7 @@ Partial Public Class mFrmH0561MT
             '入力チェック
             If txtメーカF.Text = Nothing Then
                 ' An empty From takes the configured start value and is still flagged as an error.
-                txtメーカF.Text = gudt項目Data(4).mlngInitFrom
+                txtメーカF.Text = gudt項目Data(C_メーカー).mlngInitFrom
                 gblnERR_On = True
             End If
             Dim CD_Code As Integer = CInt(txtメーカF.Text)
@@ -856,7 +856,7 @@ Partial Public Class mFrmH0561MT
 
             '入力チェック
             If txtメーカT.Text = Nothing Then
-                txtメーカT.Text = gudt項目Data(4).mlngInitTo
+                txtメーカT.Text = gudt項目Data(C_メーカー).mlngInitTo
                 txtメーカT.Focus()
                 gblnERR_On = True
             End If
@@ -891,7 +891,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    コピー無しの場合フォーカスを移動する、同一値なら全てコピー
     '***********************************************************************************
     Private Sub txtメーカF_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtメーカF.KeyDown
-        If gudt項目Data(4).mintCopyFlag <> 1 Then
+        If gudt項目Data(C_メーカー).mintCopyFlag <> 1 Then
             Exit Sub
         End If
         If e.KeyCode = Keys.Enter Then
@@ -911,7 +911,7 @@ Partial Public Class mFrmH0561MT
     '   備考        ： 
     '***********************************************************************************
     Private Sub lblメーカ_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblメーカ.MouseClick
-        If gudt項目Data(4).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintToTxtFlag = 1 Then
             Exit Sub
         End If
 
@@ -927,8 +927,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboメーカF_DropDown(sender As Object, e As System.EventArgs) Handles cboメーカF.DropDown
 
         ' Same widen-left geometry as the other lists, ending near PosX+266 while open.
-        Me.cboメーカF.SetBounds(gudt項目Data(4).mintPosX + 120, _
-                                 gudt項目Data(4).mintPosY, 146, 20)
+        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + 120, _
+                                 gudt項目Data(C_メーカー).mintPosY, 146, 20)
 
         Me.cboメーカF.MaxDropDownItems = 10
 
@@ -940,8 +940,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboメーカF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboメーカF.DropDownClosed
-        Me.cboメーカF.SetBounds(gudt項目Data(4).mintPosX + 245, _
-                                 gudt項目Data(4).mintPosY, 20, 20)
+        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + 245, _
+                                 gudt項目Data(C_メーカー).mintPosY, 20, 20)
         Me.cboメーカF.Refresh()
 
         txtメーカT.Focus()
@@ -954,8 +954,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboメーカT_DropDown(sender As Object, e As System.EventArgs) Handles cboメーカT.DropDown
 
-        Me.cboメーカT.SetBounds(gudt項目Data(4).mintPosX + 288, _
-                                 gudt項目Data(4).mintPosY, 146, 20)
+        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + 288, _
+                                 gudt項目Data(C_メーカー).mintPosY, 146, 20)
 
         Me.cboメーカT.MaxDropDownItems = 10
 
@@ -968,8 +968,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboメーカT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboメーカT.DropDownClosed
 
-        Me.cboメーカT.SetBounds(gudt項目Data(4).mintPosX + 413, _
-                                 gudt項目Data(4).mintPosY, 20, 20)
+        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + 413, _
+                                 gudt項目Data(C_メーカー).mintPosY, 20, 20)
         Me.cboメーカT.Refresh()
 
         txtメーカT.Focus()
@@ -994,7 +994,7 @@ Partial Public Class mFrmH0561MT
         lblメーカF.Text = fncMaker_Nm_Get(CInt(row.Item("CD")))
 
         ' With the copy flag on, To follows the From pick at once.
-        If gudt項目Data(4).mintCopyFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintCopyFlag = 1 Then
             txtメーカT.Text = txtメーカF.Text
             lblメーカT.Text = lblメーカF.Text
         End If
