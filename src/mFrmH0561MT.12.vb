@@ -231,13 +231,13 @@ Partial Public Class mFrmH0561MT
         lbl季節T.Text = ""
 
         'Fﾌﾚｰﾑ初期化
-        gFkey(1) = True  '終了
-        gFkey(3) = True  '中止
-        gFkey(11) = True  '検索
+        gFkey(F終了) = True  '終了
+        gFkey(F中止) = True  '中止
+        gFkey(F検索) = True  '検索
         ' Execute stays off after a reset, while the other listed keys are on.
-        gFkey(12) = False  '実行
-        gFkey(13) = True  '担当者
-        gFkey(17) = True  '設定
+        gFkey(F実行) = False  '実行
+        gFkey(F担当) = True  '担当者
+        gFkey(F設定) = True  '設定
         ' Called after all flags are set, so it sees the full set.
         Call subFkey_Function()
 

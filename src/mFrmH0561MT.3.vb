@@ -273,49 +273,49 @@ Partial Public Class mFrmH0561MT
 
         '未使用ファンクションキー初期設定
         CntFP.mcntFPintF_FUNC(0) = True
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        CntFP.mcntFPstrB_NAME(1) = "終了"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(F終了) = True
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
+        CntFP.mcntFPstrB_NAME(F終了) = "終了"
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(3) = True
-        CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(F中止) = True
+        CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(F中止) = Color.Red
 
-        CntFP.mcntFPintF_FUNC(6) = False
-        CntFP.mcntFPstrL_NAME(6) = "F" & 6
-        CntFP.mcntFPstrB_NAME(6) = "前回取消"
-        CntFP.mcntFPcolBColor(6) = Color.White
-        CntFP.mcntFPcolFColor(6) = Color.Orange
+        CntFP.mcntFPintF_FUNC(F取消) = False
+        CntFP.mcntFPstrL_NAME(F取消) = "F" & F取消
+        CntFP.mcntFPstrB_NAME(F取消) = "前回取消"
+        CntFP.mcntFPcolBColor(F取消) = Color.White
+        CntFP.mcntFPcolFColor(F取消) = Color.Orange
 
-        CntFP.mcntFPintF_FUNC(11) = True
-        CntFP.mcntFPstrL_NAME(11) = "F" & 11
-        CntFP.mcntFPstrB_NAME(11) = "抽出"
-        CntFP.mcntFPcolBColor(11) = Color.WhiteSmoke
-        CntFP.mcntFPcolFColor(11) = Color.DarkGreen
+        CntFP.mcntFPintF_FUNC(F検索) = True
+        CntFP.mcntFPstrL_NAME(F検索) = "F" & F検索
+        CntFP.mcntFPstrB_NAME(F検索) = "抽出"
+        CntFP.mcntFPcolBColor(F検索) = Color.WhiteSmoke
+        CntFP.mcntFPcolFColor(F検索) = Color.DarkGreen
 
-        CntFP.mcntFPintF_FUNC(12) = False
-        CntFP.mcntFPstrL_NAME(12) = "F" & 12
-        CntFP.mcntFPstrB_NAME(12) = "実行"
-        CntFP.mcntFPcolBColor(12) = Color.WhiteSmoke
-        CntFP.mcntFPcolFColor(12) = Color.DarkGreen
+        CntFP.mcntFPintF_FUNC(F実行) = False
+        CntFP.mcntFPstrL_NAME(F実行) = "F" & F実行
+        CntFP.mcntFPstrB_NAME(F実行) = "実行"
+        CntFP.mcntFPcolBColor(F実行) = Color.WhiteSmoke
+        CntFP.mcntFPcolFColor(F実行) = Color.DarkGreen
 
-        CntFP.mcntFPintF_FUNC(13) = True
+        CntFP.mcntFPintF_FUNC(F担当) = True
         ' Slots above 12 are labelled from F1 again (13 shows F1, 17 shows F5). Mode 2 of
         ' cntsubFP_Disp is shown while Shift is held.
-        CntFP.mcntFPstrL_NAME(13) = "F" & 1
-        CntFP.mcntFPstrB_NAME(13) = "担当者"
-        CntFP.mcntFPcolBColor(13) = Color.LightGray
-        CntFP.mcntFPcolFColor(13) = Color.Black
+        CntFP.mcntFPstrL_NAME(F担当) = "F" & 1
+        CntFP.mcntFPstrB_NAME(F担当) = "担当者"
+        CntFP.mcntFPcolBColor(F担当) = Color.LightGray
+        CntFP.mcntFPcolFColor(F担当) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(17) = True
-        CntFP.mcntFPstrL_NAME(17) = "F" & 5
-        CntFP.mcntFPstrB_NAME(17) = "設定"
-        CntFP.mcntFPcolBColor(17) = Color.LightGray
-        CntFP.mcntFPcolFColor(17) = Color.Black
+        CntFP.mcntFPintF_FUNC(F設定) = True
+        CntFP.mcntFPstrL_NAME(F設定) = "F" & 5
+        CntFP.mcntFPstrB_NAME(F設定) = "設定"
+        CntFP.mcntFPcolBColor(F設定) = Color.LightGray
+        CntFP.mcntFPcolFColor(F設定) = Color.Black
 
 
         '１０個目以降の表示⇔非表示を切り替え
@@ -578,9 +578,8 @@ Partial Public Class mFrmH0561MT
             CntFP.cntsubFP_Disp(2)
         ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
             CntFP.Focus()
-            ' Keys.F1 is 112, so F1 gives 1 and F24 (135) gives 24, matching the function bar's
-            ' slot numbers.
-            CntFP.cntFkey_Down_Chk(CInt(e.KeyCode) - 111)
+            ' F1 gives 1 and F24 gives 24, matching the function bar's slot numbers.
+            CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
         ElseIf e.KeyCode = Keys.Home Then
             ' A control without a Tag gives 0, since CInt of Nothing is 0.
             Dim intTag As Integer = CInt(Me.ActiveControl.Tag)

@@ -72,14 +72,14 @@ Partial Public Class mFrmH0561MT
         Next
 
         'ファンクションキーの設定
-        gFkey(12) = False
+        gFkey(F実行) = False
         ' F12 is switched off first and on again only when rows remain, so the key state always
         ' matches the list. An empty list leaves F12 disabled.
         subFkey_Function()
 
         If gdtbSYOHN.Rows.Count > 0 Then
             'Ｆ１２：条件クリア
-            gFkey(12) = True
+            gFkey(F実行) = True
             'ファンクションキーの設定
             subFkey_Function()
         End If
@@ -96,7 +96,7 @@ Partial Public Class mFrmH0561MT
         Dim intNEW As Integer
 
         'ファンクションキーの設定
-        gFkey(6) = False
+        gFkey(F取消) = False
         ' Disable F6 first, so the undo cannot run twice against the same pull.
         subFkey_Function()
 
@@ -116,12 +116,12 @@ Partial Public Class mFrmH0561MT
         Next
 
         'ファンクションキーの設定
-        gFkey(12) = False
+        gFkey(F実行) = False
         subFkey_Function()
 
         If gdtbSYOHN.Rows.Count > 0 Then
             'Ｆ１２：条件クリア
-            gFkey(12) = True
+            gFkey(F実行) = True
             'ファンクションキーの設定
             subFkey_Function()
         End If

@@ -73,7 +73,7 @@ Partial Public Class mFrmH0561MT
         Dim strSQL As String                        ' SQL文設定領域の設定
 
         ' F6 stays disabled while the search runs and is enabled again whatever the outcome.
-        gFkey(6) = False
+        gFkey(F取消) = False
         subFkey_Function()
 
         ' Every row already in gdtbSYOHN gets NEW = 0 before the new search runs. Rows keep the
@@ -96,7 +96,7 @@ Partial Public Class mFrmH0561MT
 
         End Select
 
-        gFkey(6) = True
+        gFkey(F取消) = True
         subFkey_Function()
 
     End Sub
