@@ -182,7 +182,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo仕入F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入F.DropDown
         '表示位置の設定
-        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + 120, gudt項目Data(C_仕入).mintPosY, 146, 20)
+        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + C_Left_A, gudt項目Data(C_仕入).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         ' The From list opens 146 pixels wide at X + 120 and shows at most 10 rows before it
         ' scrolls.
         cbo仕入F.MaxDropDownItems = 10
@@ -196,7 +196,7 @@ Partial Public Class mFrmH0561MT
         ' Collapsed, the combo is a 20-pixel button whose right edge (245 + 20 = 265) sits one
         ' pixel short of the open list's right edge (120 + 146 = 266), so the list seems to unfold
         ' from the button.
-        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + 245, gudt項目Data(C_仕入).mintPosY, 20, 20)
+        cbo仕入F.SetBounds(gudt項目Data(C_仕入).mintPosX + C_Left_B, gudt項目Data(C_仕入).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo仕入F.Refresh()
         ' Closing the From list always moves the cursor to the To box, whether or not an item was
         ' picked.
@@ -208,7 +208,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo仕入T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入T.DropDown
         '表示位置の設定
-        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + 288, gudt項目Data(C_仕入).mintPosY, 146, 20)
+        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + C_Left_D, gudt項目Data(C_仕入).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         ' The To list opens at X + 288, so its right edge is at 288 + 146 = 434.
         cbo仕入T.MaxDropDownItems = 10
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo仕入T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入T.DropDownClosed
         ' Collapsed at X + 413 with width 20 the button ends at 433, one pixel short of the open
         ' To list's end at 434.
-        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + 413, gudt項目Data(C_仕入).mintPosY, 20, 20)
+        cbo仕入T.SetBounds(gudt項目Data(C_仕入).mintPosX + C_Left_E, gudt項目Data(C_仕入).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo仕入T.Refresh()
         ' Focus is put on the To box first so that SelectNextControl starts from it and moves on
         ' to the next control in tab order, wrapping to the first one at the end.
@@ -435,7 +435,7 @@ Partial Public Class mFrmH0561MT
 
 
             '表示位置の設定
-            Me.cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + 120, gudt項目Data(C_品番).mintPosY, 146, 20)
+            Me.cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + C_Left_A, gudt項目Data(C_品番).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
             Me.cbo品番F.MaxDropDownItems = 10
         Else
             subGetHinbanNM_GET(0)
@@ -449,7 +449,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo品番F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番F.DropDownClosed
-        cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + 245, gudt項目Data(C_品番).mintPosY, 20, 20)
+        cbo品番F.SetBounds(gudt項目Data(C_品番).mintPosX + C_Left_B, gudt項目Data(C_品番).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo品番F.Refresh()
         txt品番T.Focus()
     End Sub
@@ -468,7 +468,7 @@ Partial Public Class mFrmH0561MT
 
 
             '表示位置の設定
-            Me.cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + 288, gudt項目Data(C_品番).mintPosY, 146, 20)
+            Me.cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + C_Left_D, gudt項目Data(C_品番).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
             Me.cbo品番T.MaxDropDownItems = 10
         Else
             subGetHinbanNM_GET(0)
@@ -479,7 +479,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo品番T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番T.DropDownClosed
-        cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + 413, gudt項目Data(C_品番).mintPosY, 20, 20)
+        cbo品番T.SetBounds(gudt項目Data(C_品番).mintPosX + C_Left_E, gudt項目Data(C_品番).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo品番T.Refresh()
         txt品番T.Focus()
         '次のコントロールをアクティブにする。
@@ -777,7 +777,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗F.DropDown
         '表示位置の設定
-        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + 120, gudt項目Data(C_店舗).mintPosY, 146, 20)
+        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + C_Left_A, gudt項目Data(C_店舗).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo店舗F.MaxDropDownItems = 10
 
     End Sub
@@ -786,7 +786,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗F.DropDownClosed
-        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + 245, gudt項目Data(C_店舗).mintPosY, 20, 20)
+        cbo店舗F.SetBounds(gudt項目Data(C_店舗).mintPosX + C_Left_B, gudt項目Data(C_店舗).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo店舗F.Refresh()
         txt店舗T.Focus()
     End Sub
@@ -796,7 +796,7 @@ Partial Public Class mFrmH0561MT
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗T.DropDown
         '表示位置の設定
-        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + 288, gudt項目Data(C_店舗).mintPosY, 146, 20)
+        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + C_Left_D, gudt項目Data(C_店舗).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo店舗T.MaxDropDownItems = 10
     End Sub
     '------------------------------------------------------------------------------------
@@ -804,7 +804,7 @@ Partial Public Class mFrmH0561MT
     'Ver.1.0.1(2021.12.01)
     '------------------------------------------------------------------------------------
     Private Sub cbo店舗T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗T.DropDownClosed
-        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + 413, gudt項目Data(C_店舗).mintPosY, 20, 20)
+        cbo店舗T.SetBounds(gudt項目Data(C_店舗).mintPosX + C_Left_E, gudt項目Data(C_店舗).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         cbo店舗T.Refresh()
         txt店舗T.Focus()
         '次のコントロールをアクティブにする。

@@ -92,12 +92,12 @@ Partial Public Class mFrmH0561MT
         ' While open, the combo is widened to 146 to show names. On close it shrinks to a 20-wide
         ' arrow at +245. Example: with mintPosX 100 it opens at 220..366 and closes to 345..365,
         ' so its right edge barely moves.
-        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + 120, gudt項目Data(C_担当者).mintPosY, 146, 20)
+        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + C_Left_A, gudt項目Data(C_担当者).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo担当者F.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当者F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者F.DropDownClosed
-        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + 120 + 125, gudt項目Data(C_担当者).mintPosY, 20, 20)
+        Me.cbo担当者F.SetBounds(gudt項目Data(C_担当者).mintPosX + C_Left_B, gudt項目Data(C_担当者).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo担当者F.Refresh()
         ' After a From pick, focus moves on to the To text box.
         Me.txt担当者T.Focus()
@@ -106,12 +106,12 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo担当者T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者T.DropDown
         ' The To combo follows the same pattern at +288 open and +413 closed. Example: with
         ' mintPosX 100 that is 388..534 open and 513..533 closed.
-        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + 288, gudt項目Data(C_担当者).mintPosY, 146, 20)
+        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + C_Left_D, gudt項目Data(C_担当者).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo担当者T.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当者T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo担当者T.DropDownClosed
-        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + 120 + 125 + 168, gudt項目Data(C_担当者).mintPosY, 20, 20)
+        Me.cbo担当者T.SetBounds(gudt項目Data(C_担当者).mintPosX + C_Left_E, gudt項目Data(C_担当者).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo担当者T.Refresh()
         Me.txt担当者T.Focus()
         ' After a To pick, focus moves to the control following the To text box.
@@ -319,23 +319,23 @@ Chk_Cancel:
     End Sub
 
     Private Sub cbo部門F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.DropDown
-        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + 120, gudt項目Data(C_部門).mintPosY, 146, 20)
+        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + C_Left_A, gudt項目Data(C_部門).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo部門F.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo部門F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門F.DropDownClosed
-        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + 120 + 125, gudt項目Data(C_部門).mintPosY, 20, 20)
+        Me.cbo部門F.SetBounds(gudt項目Data(C_部門).mintPosX + C_Left_B, gudt項目Data(C_部門).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo部門F.Refresh()
         Me.txt部門T.Focus()
     End Sub
 
     Private Sub cbo部門T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門T.DropDown
-        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + 288, gudt項目Data(C_部門).mintPosY, 146, 20)
+        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + C_Left_D, gudt項目Data(C_部門).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo部門T.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo部門T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門T.DropDownClosed
-        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + 120 + 125 + 168, gudt項目Data(C_部門).mintPosY, 20, 20)
+        Me.cbo部門T.SetBounds(gudt項目Data(C_部門).mintPosX + C_Left_E, gudt項目Data(C_部門).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo部門T.Refresh()
         Me.txt部門T.Focus()
         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
@@ -411,8 +411,8 @@ Chk_Cancel:
 
             Select Case intTag
                 Case 19
-                    .Top = gudt項目Data(C_登録日付).mintPosY + 21
-                    .Left = gudt項目Data(C_登録日付).mintPosX + 120 + 125
+                    .Top = gudt項目Data(C_登録日付).mintPosY + C_Top_A
+                    .Left = gudt項目Data(C_登録日付).mintPosX + C_Left_B
                     ' Slashes are removed and the 8 digits are reformatted with "0000/00/00" to
                     ' rebuild a yyyy/MM/dd string. If that is not a date, the calendar starts at
                     ' gintSTART_Date.
@@ -425,8 +425,8 @@ Chk_Cancel:
                     Ctext = Me.txt登録日付F
 
                 Case 20
-                    .Top = gudt項目Data(C_登録日付).mintPosY + 21
-                    .Left = gudt項目Data(C_登録日付).mintPosX + 120 + 125 + 168
+                    .Top = gudt項目Data(C_登録日付).mintPosY + C_Top_A
+                    .Left = gudt項目Data(C_登録日付).mintPosX + C_Left_E
                     If IsDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
                     Else
@@ -436,8 +436,8 @@ Chk_Cancel:
                     Ctext = Me.txt登録日付T
 
                 Case 21
-                    .Top = gudt項目Data(C_最終売上).mintPosY + 21
-                    .Left = gudt項目Data(C_最終売上).mintPosX + 120 + 125
+                    .Top = gudt項目Data(C_最終売上).mintPosY + C_Top_A
+                    .Left = gudt項目Data(C_最終売上).mintPosX + C_Left_B
                     If IsDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
                     Else
@@ -447,8 +447,8 @@ Chk_Cancel:
                     Ctext = Me.txt最終売上F
 
                 Case 22
-                    .Top = gudt項目Data(C_最終売上).mintPosY + 21
-                    .Left = gudt項目Data(C_最終売上).mintPosX + 120 + 125 + 168
+                    .Top = gudt項目Data(C_最終売上).mintPosY + C_Top_A
+                    .Left = gudt項目Data(C_最終売上).mintPosX + C_Left_E
                     If IsDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
                     Else

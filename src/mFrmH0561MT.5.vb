@@ -245,7 +245,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDown
         ' While open, the combo is widened to 146 px at PosX+120 so its list is readable. For
         ' example, PosX 100 gives a left edge of 220.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 120, gudt項目Data(C_免税区分).mintPosY, 146, 20)
+        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_A, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo免税区分F.MaxDropDownItems = 10
     End Sub
 
@@ -253,7 +253,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDownClosed
         ' When closed, it shrinks back to a 20 px button at PosX+245, e.g. 345 for PosX 100. The
         ' offsets must match the layout used elsewhere for these controls.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 245, gudt項目Data(C_免税区分).mintPosY, 20, 20)
+        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_B, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo免税区分F.Refresh()
         Me.txt免税区分T.Focus()
 
@@ -263,13 +263,13 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDown
         ' The To combo uses the same scheme shifted right: PosX+288 while open and PosX+413 when
         ' closed.
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 288, gudt項目Data(C_免税区分).mintPosY, 146, 20)
+        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_D, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo免税区分T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo免税区分T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDownClosed
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + 413, gudt項目Data(C_免税区分).mintPosY, 20, 20)
+        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_E, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo免税区分T.Refresh()
         Me.txt免税区分T.Focus()
         ' After focusing the To text box, this moves on to the next tab-stop control, so a pick in
@@ -434,13 +434,13 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub cbo季節F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDown
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 120, gudt項目Data(C_季節).mintPosY, 146, 20)
+        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_A, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo季節F.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDownClosed
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 245, gudt項目Data(C_季節).mintPosY, 20, 20)
+        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_B, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo季節F.Refresh()
         Me.txt季節T.Focus()
 
@@ -448,13 +448,13 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub cbo季節T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDown
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 288, gudt項目Data(C_季節).mintPosY, 146, 20)
+        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_D, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo季節T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDownClosed
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + 413, gudt項目Data(C_季節).mintPosY, 20, 20)
+        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_E, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo季節T.Refresh()
         Me.txt季節T.Focus()
         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)

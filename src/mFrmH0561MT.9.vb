@@ -189,8 +189,8 @@ Partial Public Class mFrmH0561MT
         ' Opening the list widens it to 146 px starting at PosX+120, so it ends at PosX+266. The
         ' closed box is 20 px at PosX+245 and ends at PosX+265. The list therefore grows leftward
         ' while its right edge stays within a pixel of the button.
-        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + 120, _
-                                 gudt項目Data(C_カラー).mintPosY, 146, 20)
+        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + C_Left_A, _
+                                 gudt項目Data(C_カラー).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         ' Limits the open list to ten visible rows. It is set again on every open.
         Me.cboカラーF.MaxDropDownItems = 10
@@ -205,8 +205,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboカラーF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboカラーF.DropDownClosed
         ' Puts back the 20 px button at PosX+245. Bounds are absolute, so the list can open and
         ' close any number of times without drifting.
-        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + 245, _
-                                 gudt項目Data(C_カラー).mintPosY, 20, 20)
+        Me.cboカラーF.SetBounds(gudt項目Data(C_カラー).mintPosX + C_Left_B, _
+                                 gudt項目Data(C_カラー).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboカラーF.Refresh()
 
         ' After the From list closes, input continues in the To box.
@@ -222,8 +222,8 @@ Partial Public Class mFrmH0561MT
 
         ' The To list runs from PosX+288 to PosX+434, one pixel past the closed button's span of
         ' PosX+413 to PosX+433.
-        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + 288, _
-                                 gudt項目Data(C_カラー).mintPosY, 146, 20)
+        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + C_Left_D, _
+                                 gudt項目Data(C_カラー).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboカラーT.MaxDropDownItems = 10
 
@@ -236,8 +236,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboカラーT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboカラーT.DropDownClosed
 
-        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + 413, _
-                                 gudt項目Data(C_カラー).mintPosY, 20, 20)
+        Me.cboカラーT.SetBounds(gudt項目Data(C_カラー).mintPosX + C_Left_E, _
+                                 gudt項目Data(C_カラー).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboカラーT.Refresh()
 
         txtカラーT.Focus()
@@ -445,8 +445,8 @@ Partial Public Class mFrmH0561MT
 
         ' Same geometry as colour: 120+146 while open and 245+20 when closed, both ending near
         ' PosX+266.
-        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + 120, _
-                                 gudt項目Data(C_クラス).mintPosY, 146, 20)
+        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + C_Left_A, _
+                                 gudt項目Data(C_クラス).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboクラスF.MaxDropDownItems = 10
 
@@ -458,8 +458,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboクラスF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboクラスF.DropDownClosed
-        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + 245, _
-                                 gudt項目Data(C_クラス).mintPosY, 20, 20)
+        Me.cboクラスF.SetBounds(gudt項目Data(C_クラス).mintPosX + C_Left_B, _
+                                 gudt項目Data(C_クラス).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboクラスF.Refresh()
 
         txtクラスT.Focus()
@@ -474,8 +474,8 @@ Partial Public Class mFrmH0561MT
 
         ' The open To list ends at PosX+434, matching the closed button at PosX+413 that ends at
         ' PosX+433.
-        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + 288, _
-                                 gudt項目Data(C_クラス).mintPosY, 146, 20)
+        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + C_Left_D, _
+                                 gudt項目Data(C_クラス).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboクラスT.MaxDropDownItems = 10
 
@@ -488,8 +488,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboクラスT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboクラスT.DropDownClosed
 
-        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + 413, _
-                                 gudt項目Data(C_クラス).mintPosY, 20, 20)
+        Me.cboクラスT.SetBounds(gudt項目Data(C_クラス).mintPosX + C_Left_E, _
+                                 gudt項目Data(C_クラス).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboクラスT.Refresh()
 
         txtクラスT.Focus()
@@ -689,8 +689,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboサイズF_DropDown(sender As Object, e As System.EventArgs) Handles cboサイズF.DropDown
 
         ' Opens 146 px wide from PosX+120; the closed button spans PosX+245 to PosX+265.
-        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + 120, _
-                                 gudt項目Data(C_サイズ).mintPosY, 146, 20)
+        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + C_Left_A, _
+                                 gudt項目Data(C_サイズ).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboサイズF.MaxDropDownItems = 10
 
@@ -702,8 +702,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboサイズF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboサイズF.DropDownClosed
-        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + 245, _
-                                 gudt項目Data(C_サイズ).mintPosY, 20, 20)
+        Me.cboサイズF.SetBounds(gudt項目Data(C_サイズ).mintPosX + C_Left_B, _
+                                 gudt項目Data(C_サイズ).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboサイズF.Refresh()
 
         txtサイズT.Focus()
@@ -716,8 +716,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboサイズT_DropDown(sender As Object, e As System.EventArgs) Handles cboサイズT.DropDown
 
-        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + 288, _
-                                 gudt項目Data(C_サイズ).mintPosY, 146, 20)
+        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + C_Left_D, _
+                                 gudt項目Data(C_サイズ).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboサイズT.MaxDropDownItems = 10
 
@@ -730,8 +730,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboサイズT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboサイズT.DropDownClosed
 
-        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + 413, _
-                                 gudt項目Data(C_サイズ).mintPosY, 20, 20)
+        Me.cboサイズT.SetBounds(gudt項目Data(C_サイズ).mintPosX + C_Left_E, _
+                                 gudt項目Data(C_サイズ).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboサイズT.Refresh()
 
         txtサイズT.Focus()
@@ -927,8 +927,8 @@ Partial Public Class mFrmH0561MT
     Private Sub cboメーカF_DropDown(sender As Object, e As System.EventArgs) Handles cboメーカF.DropDown
 
         ' Same widen-left geometry as the other lists, ending near PosX+266 while open.
-        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + 120, _
-                                 gudt項目Data(C_メーカー).mintPosY, 146, 20)
+        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + C_Left_A, _
+                                 gudt項目Data(C_メーカー).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboメーカF.MaxDropDownItems = 10
 
@@ -940,8 +940,8 @@ Partial Public Class mFrmH0561MT
     '   備考        ：    
     '***********************************************************************************
     Private Sub cboメーカF_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboメーカF.DropDownClosed
-        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + 245, _
-                                 gudt項目Data(C_メーカー).mintPosY, 20, 20)
+        Me.cboメーカF.SetBounds(gudt項目Data(C_メーカー).mintPosX + C_Left_B, _
+                                 gudt項目Data(C_メーカー).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboメーカF.Refresh()
 
         txtメーカT.Focus()
@@ -954,8 +954,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboメーカT_DropDown(sender As Object, e As System.EventArgs) Handles cboメーカT.DropDown
 
-        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + 288, _
-                                 gudt項目Data(C_メーカー).mintPosY, 146, 20)
+        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + C_Left_D, _
+                                 gudt項目Data(C_メーカー).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
 
         Me.cboメーカT.MaxDropDownItems = 10
 
@@ -968,8 +968,8 @@ Partial Public Class mFrmH0561MT
     '***********************************************************************************
     Private Sub cboメーカT_DropDownClosed(sender As Object, e As System.EventArgs) Handles cboメーカT.DropDownClosed
 
-        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + 413, _
-                                 gudt項目Data(C_メーカー).mintPosY, 20, 20)
+        Me.cboメーカT.SetBounds(gudt項目Data(C_メーカー).mintPosX + C_Left_E, _
+                                 gudt項目Data(C_メーカー).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cboメーカT.Refresh()
 
         txtメーカT.Focus()
