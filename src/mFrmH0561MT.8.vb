@@ -193,7 +193,7 @@ Partial Public Class mFrmH0561MT
         '項目13:カラー選択の場合
         If gudt項目Data(C_カラー).mintFlag = 1 Then
             '　カラー用コンボボックスにカラーを設定
-            Call subGetSname(8, gdtbColor)
+            Call subGetSname(C_SUB_カラー, gdtbColor)
 
             cboカラーF.DataSource = gdtbColor
             cboカラーF.DisplayMember = "NM"
@@ -203,7 +203,7 @@ Partial Public Class mFrmH0561MT
 
             '初期表示の設定
             gobjSName.mintKaisya = gintIni会社
-            gobjSName.mintMain = 8
+            gobjSName.mintMain = C_SUB_カラー
             gobjSName.mlngSub = 0
             If gobjSName.fncSname_Check() = True Then
                 gstrFreeCodeName(2) = gobjSName.mstrSname_Name
@@ -215,7 +215,7 @@ Partial Public Class mFrmH0561MT
         '項目14:サイズ選択の場合
         If gudt項目Data(C_サイズ).mintFlag = 1 Then
             '　サイズ用コンボボックスにサイズを設定
-            Call subGetSname(6, gdtbSize)
+            Call subGetSname(C_SUB_サイズ, gdtbSize)
 
             cboサイズF.DataSource = gdtbSize
             cboサイズF.DisplayMember = "NM"
@@ -225,7 +225,7 @@ Partial Public Class mFrmH0561MT
 
             '初期表示の設定
             gobjSName.mintKaisya = gintIni会社
-            gobjSName.mintMain = 6
+            gobjSName.mintMain = C_SUB_サイズ
             gobjSName.mlngSub = 0
             If gobjSName.fncSname_Check() = True Then
                 gstrFreeCodeName(2) = gobjSName.mstrSname_Name
@@ -398,11 +398,11 @@ Partial Public Class mFrmH0561MT
                 ' Codes 1308, 1306 and 1303 become master 13 with sub 8, 6 or 3. These are the
                 ' same numbers passed to subGetSname for colour, size and season.
                 intMAIN = 13
-                intSUB = 8
+                intSUB = C_SUB_カラー
             End If
             If intMAIN = 1306 Then
                 intMAIN = 13
-                intSUB = 6
+                intSUB = C_SUB_サイズ
             End If
             If intMAIN = 1303 Then
                 intMAIN = 13
