@@ -69,12 +69,9 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim strSiire As String
-            strSiire = Me.txt仕入F.Text
-
             ' A non-numeric box makes CInt throw here; only the error checks above keep such text
             ' from arriving.
-            lbl仕入F.Text = fncSiire_Nm_Get(CInt(strSiire))
+            lbl仕入F.Text = fncSiire_Nm_Get(CInt(Me.txt仕入F.Text))
 
             'From側イニシャルチェックの場合
             If gblnFromTo = True Then
@@ -108,8 +105,6 @@ Partial Public Class mFrmH0561MT
 
         If gblnChk_Cancel Or Me.txt仕入T.NnsErrValue Then
         Else
-            Dim intSiire As Integer
-
             If Me.txt仕入T.Text = vbNullString Then
                 Me.txt仕入T.Text = gudt項目Data(C_仕入).mlngInitTo
                 Me.txt仕入T.Focus()
@@ -128,8 +123,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                intSiire = CInt(Me.txt仕入T.Text)
-                lbl仕入T.Text = fncSiire_Nm_Get(intSiire)
+                lbl仕入T.Text = fncSiire_Nm_Get(CInt(Me.txt仕入T.Text))
 
                 ' Clears an earlier reversed-range message once the range is in order.
                 CntFP.mcntFPstrMsg = ""
@@ -311,16 +305,13 @@ Partial Public Class mFrmH0561MT
             End If
 
 
-            Dim strHinban As String
-            strHinban = Me.txt品番F.Text
-
             ' Cleared first so that a name found for an earlier maker does not remain once the two
             ' maker codes differ.
             Me.lbl品番F.Text = ""
             ' A part name is looked up only when the maker range is a single maker, because the
             ' lookup takes one maker code; otherwise the label stays blank from the line above.
             If intMakerF = intMakerT Then
-                lbl品番F.Text = fncHinban_Nm_Get(intMakerF, strHinban)
+                lbl品番F.Text = fncHinban_Nm_Get(intMakerF, Me.txt品番F.Text)
             End If
 
             'From側イニシャルチェックの場合
@@ -350,7 +341,6 @@ Partial Public Class mFrmH0561MT
         ' runs.
         Dim intMakerF As Integer = CInt(Me.txtメーカF.Text)
         Dim intMakerT As Integer = CInt(Me.txtメーカT.Text)
-        Dim strHinban As String
 
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
@@ -374,11 +364,10 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                strHinban = Me.txt品番T.Text
                 Me.lbl品番T.Text = ""
                 ' As on the From side, a name is shown only when both maker codes are the same.
                 If intMakerF = intMakerT Then
-                    lbl品番T.Text = fncHinban_Nm_Get(intMakerF, strHinban)
+                    lbl品番T.Text = fncHinban_Nm_Get(intMakerF, Me.txt品番T.Text)
                 End If
 
                 CntFP.mcntFPstrMsg = ""
@@ -425,13 +414,11 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo品番F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番F.DropDown
         Dim intMakerF As Integer = CInt(Me.txtメーカF.Text)
         Dim intMakerT As Integer = CInt(Me.txtメーカT.Text)
-        Dim intMaker As Integer = 0
 
         ' The list is widened only when both maker codes match; otherwise subGetHinbanNM_GET is
         ' called with 0 and the combo keeps its 20-pixel collapsed size.
         If intMakerF = intMakerT Then
-            intMaker = intMakerF
-            subGetHinbanNM_GET(intMaker)
+            subGetHinbanNM_GET(intMakerF)
 
 
             '表示位置の設定
@@ -460,11 +447,9 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo品番T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo品番T.DropDown
         Dim intMakerF As Integer = CInt(Me.txtメーカF.Text)
         Dim intMakerT As Integer = CInt(Me.txtメーカT.Text)
-        Dim intMaker As Integer = 0
 
         If intMakerF = intMakerT Then
-            intMaker = intMakerF
-            subGetHinbanNM_GET(intMaker)
+            subGetHinbanNM_GET(intMakerF)
 
 
             '表示位置の設定
@@ -555,12 +540,8 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim lngSyohn As Long
-            ' The text is converted to Long the way CLng would; non-numeric text throws, and empty
-            ' text was replaced on the lines above.
-            lngSyohn = Me.txt商品F.Text
-
-            lbl商品F.Text = fncSyohn_Nm_Get(lngSyohn)
+            ' CLng throws on non-numeric text; empty text was replaced on the lines above.
+            lbl商品F.Text = fncSyohn_Nm_Get(CLng(Me.txt商品F.Text))
 
             'From側イニシャルチェックの場合
             If gblnFromTo = True Then
@@ -591,8 +572,6 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim lngSyohn As Long
-
             '相関チェック
             If CLng(Me.txt商品F.Text) > CLng(Me.txt商品T.Text) Then
 
@@ -604,8 +583,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                lngSyohn = CLng(Me.txt商品T.Text)
-                Me.lbl商品T.Text = fncSyohn_Nm_Get(lngSyohn)
+                Me.lbl商品T.Text = fncSyohn_Nm_Get(CLng(Me.txt商品T.Text))
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
@@ -680,10 +658,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim strTenpo As String
-            strTenpo = Me.txt店舗F.Text
-
-            lbl店舗F.Text = fncTenpo_Nm_Get(CInt(strTenpo))
+            lbl店舗F.Text = fncTenpo_Nm_Get(CInt(Me.txt店舗F.Text))
 
             'From側イニシャルチェックの場合
             If gblnFromTo = True Then
@@ -712,8 +687,6 @@ Partial Public Class mFrmH0561MT
 
         If gblnChk_Cancel Or Me.txt店舗T.NnsErrValue Then
         Else
-            Dim intTenpo As Integer
-
             If Me.txt店舗T.Text = vbNullString Then
                 Me.txt店舗T.Text = gudt項目Data(C_店舗).mlngInitTo
                 Me.txt店舗T.Focus()
@@ -731,8 +704,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             Else
                 '相関OKの場合
-                intTenpo = CInt(Me.txt店舗T.Text)
-                Me.lbl店舗T.Text = fncTenpo_Nm_Get(intTenpo)
+                Me.lbl店舗T.Text = fncTenpo_Nm_Get(CInt(Me.txt店舗T.Text))
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)

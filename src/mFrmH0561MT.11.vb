@@ -17,9 +17,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim intTanto As Integer
-            intTanto = CInt(txt担当者F.Text)
-            lbl担当者F.Text = fncTanto_Nm_Get(intTanto)
+            lbl担当者F.Text = fncTanto_Nm_Get(CInt(txt担当者F.Text))
 
             If gblnFromTo = True Then
                 txt担当者T.Text = txt担当者F.Text
@@ -49,7 +47,6 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
 
-            Dim intTanto As Integer
             ' A From code greater than the To code puts message 16,16 in panel slot 5 and keeps
             ' focus on To. A valid range clears that message.
             If CInt(txt担当者F.Text) > CInt(txt担当者T.Text) Then
@@ -60,8 +57,7 @@ Partial Public Class mFrmH0561MT
                     gblnERR_On = True
                 End With
             Else
-                intTanto = CInt(txt担当者T.Text)
-                lbl担当者T.Text = fncTanto_Nm_Get(intTanto)
+                lbl担当者T.Text = fncTanto_Nm_Get(CInt(txt担当者T.Text))
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
@@ -254,9 +250,7 @@ Chk_Cancel:
                 gblnERR_On = True
             End If
 
-            Dim intBumon As Integer
-            intBumon = CInt(txt部門F.Text)
-            lbl部門F.Text = fncBumon_Nm_Get(intBumon)
+            lbl部門F.Text = fncBumon_Nm_Get(CInt(txt部門F.Text))
 
             If gblnFromTo = True Then
                 txt部門T.Text = txt部門F.Text
@@ -284,7 +278,6 @@ Chk_Cancel:
                 gblnERR_On = True
             End If
 
-            Dim intBumon As Integer
             If CInt(txt部門F.Text) > CInt(txt部門T.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -293,8 +286,7 @@ Chk_Cancel:
                     gblnERR_On = True
                 End With
             Else
-                intBumon = CInt(txt部門T.Text)
-                lbl部門T.Text = fncBumon_Nm_Get(intBumon)
+                lbl部門T.Text = fncBumon_Nm_Get(CInt(txt部門T.Text))
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
@@ -419,7 +411,7 @@ Chk_Cancel:
                     If IsDate(Format(CInt(Replace(txt登録日付F.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付F.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
                     Ctext = Me.txt登録日付F
@@ -430,7 +422,7 @@ Chk_Cancel:
                     If IsDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
                     Ctext = Me.txt登録日付T
@@ -441,7 +433,7 @@ Chk_Cancel:
                     If IsDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
                     Ctext = Me.txt最終売上F
@@ -452,7 +444,7 @@ Chk_Cancel:
                     If IsDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00")) Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
                     Ctext = Me.txt最終売上T
@@ -525,7 +517,6 @@ Chk_Cancel:
     ''' throws DuplicateNameException on a repeated column name.
     ''' </summary>
     Private Sub subGetTenpoNM()
-        Dim strNAME As String = Nothing
         Dim ArPKey(0) As System.Data.DataColumn
         ArPKey(0) = gdtbTenpo.Columns.Add("CD", GetType(System.Int32))
         gdtbTenpo.PrimaryKey = ArPKey
@@ -537,7 +528,6 @@ Chk_Cancel:
     End Sub
 
     Private Sub subGetBumonNM()
-        Dim strNAME As String = Nothing
         Dim ArPKey(0) As System.Data.DataColumn
         ArPKey(0) = gdtbBumon.Columns.Add("CD", GetType(System.Int32))
         gdtbBumon.PrimaryKey = ArPKey
@@ -549,7 +539,6 @@ Chk_Cancel:
     End Sub
 
     Private Sub subGetSiireNM()
-        Dim strNAME As String = Nothing
         Dim ArPKey(0) As System.Data.DataColumn
         ArPKey(0) = gdtbSiire.Columns.Add("CD", GetType(System.Int32))
         gdtbSiire.PrimaryKey = ArPKey
@@ -561,7 +550,6 @@ Chk_Cancel:
     End Sub
 
     Private Sub subGetMakerNM()
-        Dim strNAME As String = Nothing
         Dim ArPKey(0) As System.Data.DataColumn
         ArPKey(0) = gdtbMaker.Columns.Add("CD", GetType(System.Int32))
         gdtbMaker.PrimaryKey = ArPKey

@@ -14,7 +14,7 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Private Sub subGetClassNM()
 
-        Dim key(0) As DataColumn, strWork As String
+        Dim key(0) As DataColumn
         'データテーブル作成
         key(0) = gdtbClass.Columns.Add("CD", Type.GetType("System.Int32"))
         ' The key is set before the fill so rows can be looked up by CD with Rows.Find.
@@ -38,7 +38,7 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Private Sub subGetHinbanNM()
 
-        Dim key(0) As DataColumn, strWork As String
+        Dim key(0) As DataColumn
 
         key(0) = gdtbHinban.Columns.Add("CD", Type.GetType("System.String"))
         gdtbHinban.PrimaryKey = key
@@ -85,7 +85,7 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Private Sub subGetTantoNM()
 
-        Dim key(0) As DataColumn, strWork As String
+        Dim key(0) As DataColumn
 
         key(0) = gdtbTanto.Columns.Add("CD", Type.GetType("System.Int64"))
         gdtbTanto.PrimaryKey = key
@@ -107,7 +107,7 @@ Partial Public Class mFrmH0561MT
     ''' </summary>
     Private Sub subGetSname(ByVal inMain As Integer, ByRef DataTable As DataTable)
 
-        Dim key(0) As DataColumn, strWork As String
+        Dim key(0) As DataColumn
 
         key(0) = DataTable.Columns.Add("CD", Type.GetType("System.Int64"))
         DataTable.PrimaryKey = key

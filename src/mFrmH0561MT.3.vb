@@ -10,8 +10,6 @@ Partial Public Class mFrmH0561MT
 #Region "共通項目"
     Private Sub mFrmH0561MT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim ColumnPK(0) As DataColumn
-
         gstrVER = "Ver " & Me.ProductVersion
 
         'システムメニューボタン
@@ -582,8 +580,7 @@ Partial Public Class mFrmH0561MT
             CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
         ElseIf e.KeyCode = Keys.Home Then
             ' A control without a Tag gives 0, since CInt of Nothing is 0.
-            Dim intTag As Integer = CInt(Me.ActiveControl.Tag)
-            subHome_Key_Down(intTag)
+            subHome_Key_Down(CInt(Me.ActiveControl.Tag))
         ElseIf e.KeyCode = Keys.Up Then
             gblnChk_Cancel = True
             Me.SelectNextControl(Me.ActiveControl, False, True, True, True)

@@ -41,7 +41,7 @@ Partial Public Class mFrmH0561MT
     Private Sub Sub商品_DataTable_Set(dtbDT As DataTable)
 
         Dim drwSYOHN As DataRow
-        Dim i As Integer, j As Integer
+        Dim i As Integer
         Dim keys(1) As Object
 
         For i = 0 To dtbDT.Rows.Count - 1

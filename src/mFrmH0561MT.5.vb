@@ -127,13 +127,12 @@ Partial Public Class mFrmH0561MT
 
 
     Private Sub txt免税区分F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt免税区分F.LostFocus
-        Dim intWk As Integer
 
         gblnERR_On = False
         ' Records Me.ActiveControl as it stands while this field loses focus.
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt免税区分F.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt免税区分F.NnsErrValue = True Then
         Else
             ' An empty From takes the configured initial value, and gblnERR_On is raised so the
             ' fill is flagged.
@@ -143,8 +142,7 @@ Partial Public Class mFrmH0561MT
             End If
 
             ' The text must be numeric here, because CInt throws on anything else.
-            intWk = CInt(txt免税区分F.Text)
-            lbl免税区分F.Text = fncMenzei_Nm_Get(intWk)
+            lbl免税区分F.Text = fncMenzei_Nm_Get(CInt(txt免税区分F.Text))
 
             ' gblnFromTo is set only by Enter in KeyDown. It is cleared below on every exit, even
             ' when the checks were skipped, so a copy never carries over to a later focus change.
@@ -156,7 +154,7 @@ Partial Public Class mFrmH0561MT
         gblnFromTo = False
         ' Carries this field's error state into the next LostFocus, whose checks are skipped while
         ' it is True.
-        gblnChk_Cancel = CBool(txt免税区分F.NnsErrValue)
+        gblnChk_Cancel = txt免税区分F.NnsErrValue
 
     End Sub
 
@@ -167,12 +165,11 @@ Partial Public Class mFrmH0561MT
 
 
     Private Sub txt免税区分T_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt免税区分T.LostFocus
-        Dim intWk As Integer
 
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt免税区分T.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt免税区分T.NnsErrValue = True Then
         Else
             ' An empty To takes the configured initial value, and focus is pulled back to it.
             If txt免税区分T.Text = Nothing Then
@@ -194,8 +191,7 @@ Partial Public Class mFrmH0561MT
                 End With
 
             Else
-                intWk = CInt(txt免税区分T.Text)
-                lbl免税区分T.Text = fncMenzei_Nm_Get(intWk)
+                lbl免税区分T.Text = fncMenzei_Nm_Get(CInt(txt免税区分T.Text))
                 ' On a valid range, the earlier range-error message is cleared from the function
                 ' key panel.
                 CntFP.mcntFPstrMsg = ""
@@ -203,7 +199,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = False
             End If
         End If
-        gblnChk_Cancel = CBool(txt免税区分T.NnsErrValue)
+        gblnChk_Cancel = txt免税区分T.NnsErrValue
 
     End Sub
 
@@ -245,7 +241,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDown
         ' While open, the combo is widened to 146 px at PosX+120 so its list is readable. For
         ' example, PosX 100 gives a left edge of 220.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_A, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
+        Me.cbo免税区分F.SetBounds(gudt項目Data(C_免税区分).mintPosX + C_Left_A, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo免税区分F.MaxDropDownItems = 10
     End Sub
 
@@ -253,7 +249,7 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分F.DropDownClosed
         ' When closed, it shrinks back to a 20 px button at PosX+245, e.g. 345 for PosX 100. The
         ' offsets must match the layout used elsewhere for these controls.
-        Me.cbo免税区分F.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_B, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
+        Me.cbo免税区分F.SetBounds(gudt項目Data(C_免税区分).mintPosX + C_Left_B, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo免税区分F.Refresh()
         Me.txt免税区分T.Focus()
 
@@ -263,13 +259,13 @@ Partial Public Class mFrmH0561MT
     Private Sub cbo免税区分T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDown
         ' The To combo uses the same scheme shifted right: PosX+288 while open and PosX+413 when
         ' closed.
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_D, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
+        Me.cbo免税区分T.SetBounds(gudt項目Data(C_免税区分).mintPosX + C_Left_D, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo免税区分T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo免税区分T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo免税区分T.DropDownClosed
-        Me.cbo免税区分T.SetBounds(CInt(gudt項目Data(C_免税区分).mintPosX) + C_Left_E, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
+        Me.cbo免税区分T.SetBounds(gudt項目Data(C_免税区分).mintPosX + C_Left_E, gudt項目Data(C_免税区分).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo免税区分T.Refresh()
         Me.txt免税区分T.Focus()
         ' After focusing the To text box, this moves on to the next tab-stop control, so a pick in
@@ -338,20 +334,18 @@ Partial Public Class mFrmH0561MT
 
 
     Private Sub txt季節F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt季節F.LostFocus
-        Dim intWk As Integer
 
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt季節F.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt季節F.NnsErrValue = True Then
         Else
             If txt季節F.Text = Nothing Then
                 txt季節F.Text = CStr(gudt項目Data(C_季節).mlngInitFrom)
                 gblnERR_On = True
             End If
 
-            intWk = CInt(txt季節F.Text)
-            lbl季節F.Text = fncKisetu_Nm_Get(intWk)
+            lbl季節F.Text = fncKisetu_Nm_Get(CInt(txt季節F.Text))
 
             If gblnFromTo = True Then
                 txt季節T.Text = txt季節F.Text
@@ -359,7 +353,7 @@ Partial Public Class mFrmH0561MT
             End If
         End If
         gblnFromTo = False
-        gblnChk_Cancel = CBool(txt季節F.NnsErrValue)
+        gblnChk_Cancel = txt季節F.NnsErrValue
 
     End Sub
 
@@ -370,12 +364,11 @@ Partial Public Class mFrmH0561MT
 
 
     Private Sub txt季節T_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt季節T.LostFocus
-        Dim intWk As Integer
 
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt季節T.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt季節T.NnsErrValue = True Then
         Else
             If txt季節T.Text = Nothing Then
                 txt季節T.Text = CStr(gudt項目Data(C_季節).mlngInitTo)
@@ -392,14 +385,13 @@ Partial Public Class mFrmH0561MT
                 End With
 
             Else
-                intWk = CInt(txt季節T.Text)
-                lbl季節T.Text = fncKisetu_Nm_Get(intWk)
+                lbl季節T.Text = fncKisetu_Nm_Get(CInt(txt季節T.Text))
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
             End If
         End If
-        gblnChk_Cancel = CBool(txt季節T.NnsErrValue)
+        gblnChk_Cancel = txt季節T.NnsErrValue
 
     End Sub
 
@@ -434,13 +426,13 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub cbo季節F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDown
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_A, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
+        Me.cbo季節F.SetBounds(gudt項目Data(C_季節).mintPosX + C_Left_A, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo季節F.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節F_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節F.DropDownClosed
-        Me.cbo季節F.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_B, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
+        Me.cbo季節F.SetBounds(gudt項目Data(C_季節).mintPosX + C_Left_B, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo季節F.Refresh()
         Me.txt季節T.Focus()
 
@@ -448,13 +440,13 @@ Partial Public Class mFrmH0561MT
     End Sub
 
     Private Sub cbo季節T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDown
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_D, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
+        Me.cbo季節T.SetBounds(gudt項目Data(C_季節).mintPosX + C_Left_D, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo季節T.MaxDropDownItems = 10
     End Sub
 
 
     Private Sub cbo季節T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo季節T.DropDownClosed
-        Me.cbo季節T.SetBounds(CInt(gudt項目Data(C_季節).mintPosX) + C_Left_E, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
+        Me.cbo季節T.SetBounds(gudt項目Data(C_季節).mintPosX + C_Left_E, gudt項目Data(C_季節).mintPosY, C_ComboBoxWidth_Org, C_ComboBoxHeight)
         Me.cbo季節T.Refresh()
         Me.txt季節T.Focus()
         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
@@ -495,7 +487,7 @@ Partial Public Class mFrmH0561MT
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt最終売上F.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt最終売上F.NnsErrValue = True Then
         Else
             If txt最終売上F.Text = Nothing Then
                 txt最終売上F.Text = CStr(gudt項目Data(C_最終売上).mlngInitFrom)
@@ -508,7 +500,7 @@ Partial Public Class mFrmH0561MT
             End If
         End If
         gblnFromTo = False
-        gblnChk_Cancel = CBool(txt最終売上F.NnsErrValue)
+        gblnChk_Cancel = txt最終売上F.NnsErrValue
 
     End Sub
 
@@ -523,7 +515,7 @@ Partial Public Class mFrmH0561MT
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt最終売上T.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt最終売上T.NnsErrValue = True Then
         Else
             If txt最終売上T.Text = Nothing Then
                 txt最終売上T.Text = CStr(gudt項目Data(C_最終売上).mlngInitTo)
@@ -547,7 +539,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = False
             End If
         End If
-        gblnChk_Cancel = CBool(txt最終売上T.NnsErrValue)
+        gblnChk_Cancel = txt最終売上T.NnsErrValue
 
     End Sub
 
@@ -603,7 +595,7 @@ Partial Public Class mFrmH0561MT
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt登録日付F.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt登録日付F.NnsErrValue = True Then
         Else
             If txt登録日付F.Text = Nothing Then
                 txt登録日付F.Text = CStr(gudt項目Data(C_登録日付).mlngInitFrom)
@@ -615,7 +607,7 @@ Partial Public Class mFrmH0561MT
             End If
         End If
         gblnFromTo = False
-        gblnChk_Cancel = CBool(txt登録日付F.NnsErrValue)
+        gblnChk_Cancel = txt登録日付F.NnsErrValue
 
     End Sub
 
@@ -630,7 +622,7 @@ Partial Public Class mFrmH0561MT
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        If gblnChk_Cancel = True Or CBool(txt登録日付T.NnsErrValue) = True Then
+        If gblnChk_Cancel = True Or txt登録日付T.NnsErrValue = True Then
         Else
             If txt登録日付T.Text = Nothing Then
                 txt登録日付T.Text = CStr(gudt項目Data(C_登録日付).mlngInitTo)
@@ -654,7 +646,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = False
             End If
         End If
-        gblnChk_Cancel = CBool(txt登録日付T.NnsErrValue)
+        gblnChk_Cancel = txt登録日付T.NnsErrValue
 
     End Sub
 

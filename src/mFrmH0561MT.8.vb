@@ -276,7 +276,6 @@ Partial Public Class mFrmH0561MT
     '　Ｆキー押下時処理処理
     '---------------------------------------------------------------------------------------------------------
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
-        Dim strMSG As String = ""
         Dim intIdx As Integer
         Dim dtr As DataRow
         Dim frmChkKbn As FrmH0561MT_設定

@@ -67,10 +67,9 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
             'ｶﾗｰ名称の表示
-            Dim CD_Code As Integer = CInt(txtカラーF.Text)
-            ' CInt above needs numeric text; an empty box has already been replaced by the start
+            ' CInt needs numeric text; an empty box has already been replaced by the start
             ' value.
-            lblカラーF.Text = fncColor_Nm_Get(CD_Code)
+            lblカラーF.Text = fncColor_Nm_Get(CInt(txtカラーF.Text))
 
 
             ' gblnFromTo is armed by Enter with a non-zero code in the KeyDown handler, so To is
@@ -128,8 +127,7 @@ Partial Public Class mFrmH0561MT
             Else
                 ' The To name is refreshed only for a valid range; after a rejection the label
                 ' keeps its old name.
-                Dim CD_Code As Integer = CInt(txtカラーT.Text)
-                lblカラーT.Text = fncColor_Nm_Get(CD_Code)
+                lblカラーT.Text = fncColor_Nm_Get(CInt(txtカラーT.Text))
 
                 ' A valid range clears any earlier range message and resets the error flag, even
                 ' when To was just filled from empty.
@@ -241,11 +239,9 @@ Partial Public Class mFrmH0561MT
         Me.cboカラーT.Refresh()
 
         txtカラーT.Focus()
-        Dim objControl As Control
-        objControl = Me.ActiveControl()
         ' After the To list closes, focus goes to the To text box and then to the next tab stop
         ' after it, wrapping to the first one at the end.
-        Me.SelectNextControl(objControl, True, True, True, True)
+        Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
     End Sub
 
@@ -338,8 +334,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
             'クラス名称の表示
-            Dim CD_Code As Integer = CInt(txtクラスF.Text)
-            lblクラスF.Text = fncClass_Nm_Get(CD_Code)
+            lblクラスF.Text = fncClass_Nm_Get(CInt(txtクラスF.Text))
 
 
             ' Copies to To only after Enter armed gblnFromTo in the KeyDown handler.
@@ -390,9 +385,8 @@ Partial Public Class mFrmH0561MT
                     gblnERR_On = True
                 End With
             Else
-                Dim CD_Code As Integer = CInt(txtクラスT.Text)
                 ' The name is refreshed only when the range is valid.
-                lblクラスT.Text = fncClass_Nm_Get(CD_Code)
+                lblクラスT.Text = fncClass_Nm_Get(CInt(txtクラスT.Text))
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(enumSW.b5)
@@ -493,9 +487,7 @@ Partial Public Class mFrmH0561MT
         Me.cboクラスT.Refresh()
 
         txtクラスT.Focus()
-        Dim objControl As Control
-        objControl = Me.ActiveControl()
-        Me.SelectNextControl(objControl, True, True, True, True)
+        Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
     End Sub
 
@@ -583,8 +575,7 @@ Partial Public Class mFrmH0561MT
                 gblnERR_On = True
             End If
             'サイズ名称の表示
-            Dim CD_Code As Integer = CInt(txtサイズF.Text)
-            lblサイズF.Text = fncSize_Nm_Get(CD_Code)
+            lblサイズF.Text = fncSize_Nm_Get(CInt(txtサイズF.Text))
 
 
             ' Copies only after Enter on a non-zero code armed gblnFromTo.
@@ -633,8 +624,7 @@ Partial Public Class mFrmH0561MT
                     gblnERR_On = True
                 End With
             Else
-                Dim CD_Code As Integer = CInt(txtサイズT.Text)
-                lblサイズT.Text = fncSize_Nm_Get(CD_Code)
+                lblサイズT.Text = fncSize_Nm_Get(CInt(txtサイズT.Text))
 
                 ' A valid range clears the message and the error flag, even after To was
                 ' defaulted.
@@ -735,9 +725,7 @@ Partial Public Class mFrmH0561MT
         Me.cboサイズT.Refresh()
 
         txtサイズT.Focus()
-        Dim objControl As Control
-        objControl = Me.ActiveControl()
-        Me.SelectNextControl(objControl, True, True, True, True)
+        Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
     End Sub
 
@@ -820,8 +808,7 @@ Partial Public Class mFrmH0561MT
                 txtメーカF.Text = gudt項目Data(C_メーカー).mlngInitFrom
                 gblnERR_On = True
             End If
-            Dim CD_Code As Integer = CInt(txtメーカF.Text)
-            lblメーカF.Text = fncMaker_Nm_Get(CD_Code)
+            lblメーカF.Text = fncMaker_Nm_Get(CInt(txtメーカF.Text))
 
 
             ' Copies only after Enter on a non-zero code armed gblnFromTo.
@@ -871,8 +858,7 @@ Partial Public Class mFrmH0561MT
                     gblnERR_On = True
                 End With
             Else
-                Dim CD_Code As Integer = CInt(txtメーカT.Text)
-                lblメーカT.Text = fncMaker_Nm_Get(CD_Code)
+                lblメーカT.Text = fncMaker_Nm_Get(CInt(txtメーカT.Text))
 
                 ' A valid range clears the message and the error flag.
                 CntFP.mcntFPstrMsg = ""
@@ -973,10 +959,8 @@ Partial Public Class mFrmH0561MT
         Me.cboメーカT.Refresh()
 
         txtメーカT.Focus()
-        Dim objControl As Control
-        objControl = Me.ActiveControl()
         ' Moves past the To text box to the next tab stop, wrapping at the end.
-        Me.SelectNextControl(objControl, True, True, True, True)
+        Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
     End Sub
 
