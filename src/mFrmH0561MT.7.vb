@@ -1,11 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports MSDataSet = System.Data
-Imports MSDataSource = System.Data.SqlClient
-Imports OraDB = Oracle.DataAccess.Client
-Imports ORADataReader = Oracle.DataAccess.Client.OracleDataReader
-
 Partial Public Class mFrmH0561MT
 	Inherits System.Windows.Forms.Form
 

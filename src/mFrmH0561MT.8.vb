@@ -358,7 +358,6 @@ Partial Public Class mFrmH0561MT
                     Exit Sub
                 End If
         End Select
-        e = 0
 
     End Sub
 
