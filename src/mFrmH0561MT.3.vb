@@ -326,8 +326,8 @@ Partial Public Class mFrmH0561MT
         'XMLファイルの読込み
         Call subXml_画面定義_Read()
 
-        'EXCELファイル名の設定
-        Call SubKMF_DataTable_New()
+        '商品抽出一覧の列を作成
+        Call Sub商品_DataTable_New()
 
 
         '画面初期化

@@ -16,7 +16,7 @@ Partial Public Class mFrmH0561MT
     Inherits System.Windows.Forms.Form
 
     '商品抽出一覧格納用
-    Private Sub SubKMF_DataTable_New()
+    Private Sub Sub商品_DataTable_New()
 
         '商品抽出一覧データを空にする
         gdtbSYOHN.Clear()
